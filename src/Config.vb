@@ -70,7 +70,7 @@ Public Class Config
     ''' The root of the system folder plus "windows\fonts", e.g. "C:\" &amp; "windows\fonts" gives
     ''' "C:\windows\fonts".
     ''' </summary>
-    Public Shared Property default_fonts_dir As String = Path.GetPathRoot(Environment.GetFolderPath(Environment.SpecialFolder.System)) & "windows\fonts"
+    Public Shared Property default_fonts_dir As String = Path.GetPathRoot(Environment.GetFolderPath(Environment.SpecialFolder.System) & "\") & "windows\fonts"
     ''' <summary>
     ''' The system ANSI code page as text, e.g. 1252 becomes "1252"; SubtitleEncoding starts from
     ''' this.

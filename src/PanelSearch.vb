@@ -2,8 +2,8 @@ Imports System.ComponentModel
 Imports System.Threading
 Imports System.Collections
 
-Imports ZenvitorVideo.SearchInfo
-Imports ZenvitorVideo
+Imports ApowersoftVideo.SearchInfo
+Imports ApowersoftVideo
 
 
 Public Class PanelSearch
@@ -130,10 +130,10 @@ Public Class PanelSearch
 
                             .Controls.Clear()
 
-                            Dim res As ZenvitorVideo.SearchInfo.VideoEntry()
+                            Dim res As ApowersoftVideo.SearchInfo.VideoEntry()
                             res = SearchResult.Entrys
                             For m = 0 To res.Length - 1
-                                Dim entry As ZenvitorVideo.SearchInfo.VideoEntry
+                                Dim entry As ApowersoftVideo.SearchInfo.VideoEntry
                                 entry = res(m)
                                 If Not (entry Is Nothing) Then
                                     With entry
@@ -320,9 +320,9 @@ Public Class PanelSearch
             Cache.PanelSearchResult = Panel_SearchResult
 
             ' try to load last result
-            Dim res As ZenvitorVideo.SearchInfo.VideoEntry() = Cache.LoadCacheSearch()
+            Dim res As ApowersoftVideo.SearchInfo.VideoEntry() = Cache.LoadCacheSearch()
             If Not (res Is Nothing) Then
-                SearchResult = New ZenvitorVideo.SearchInfo()
+                SearchResult = New ApowersoftVideo.SearchInfo()
                 With SearchResult
                     .Entrys = res
                     ' Cached results carry TotalResults 0 and CurrentPage 0, so TotalResultCount
@@ -693,9 +693,9 @@ Public Class PanelSearch
 
             Select Case channel.From
                 Case VideoChannels.website.redtube
-                    SearchResult = ZenvitorVideo.VideoSearch.ParseRedTubeDataXML(html)
+                    SearchResult = ApowersoftVideo.VideoSearch.ParseRedTubeDataXML(html)
                 Case VideoChannels.website.youtube
-                    SearchResult = ZenvitorVideo.VideoSearch.ParseYouTubeDataJson(html)
+                    SearchResult = ApowersoftVideo.VideoSearch.ParseYouTubeDataJson(html)
             End Select
 
             If Not (SearchResult Is Nothing) Then

@@ -1,4 +1,4 @@
-Imports Zenvitor.CommUtilities
+Imports Apowersoft.CommUtilities
 Public Class Reg
     Public Delegate Sub onServerVerifyStateChangedEventHandler(ByVal state As enumLicenseState)
     Public Shared Event onServerVerifyStateChanged As onServerVerifyStateChangedEventHandler
@@ -6,7 +6,7 @@ Public Class Reg
     Private Class LicenseCompare
         Implements License.ILicenseCompare
 
-        Public Function Compare(ByVal Email As String, ByVal strCode As String) As Boolean Implements Zenvitor.CommUtilities.License.ILicenseCompare.Compare
+        Public Function Compare(ByVal Email As String, ByVal strCode As String) As Boolean Implements Apowersoft.CommUtilities.License.ILicenseCompare.Compare
             Try
                 '需要注意的是
                 'strCode参数是不包含换行字符的，也就是说，生成的Code是没有换行符的。否则，我们可能不再换行显示了。

@@ -51,7 +51,7 @@ Public Class ctl_download_nav
             Select Case _TabType
                 Case CurrentDownloadTab.Downloading
                     picIcon.Image = My.Resources.downloading
-                Case CurrentDownloadTab.Downloaded
+                Case CurrentDownloadTab.Completed
                     picIcon.Image = My.Resources.completedownload
             End Select
         End Set

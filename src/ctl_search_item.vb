@@ -28,7 +28,7 @@ Public Class ctl_search_item
     Public Property ImageUrl As String = ""
     Public Property ImageFile As String = ""
     Private _status As SearchStatus = SearchStatus.Normal
-    Public Property VideoEntry As ZenvitorVideo.SearchInfo.VideoEntry = Nothing
+    Public Property VideoEntry As ApowersoftVideo.SearchInfo.VideoEntry = Nothing
     Private Delegate Sub delegateDoSomething(ByVal ActionType As String, ByVal Args As Object)
     Private DoSomething As New delegateDoSomething(AddressOf Do_Something)
 #End Region
@@ -242,7 +242,7 @@ Public Class ctl_search_item
 
         If Not VideoEntry Is Nothing Then
             With VideoEntry
-                If Not .Statistics Is Nothing And .Website = ZenvitorVideo.SearchInfo.SearchFrom.YOUTUBE Then
+                If Not .Statistics Is Nothing And .Website = ApowersoftVideo.SearchInfo.SearchFrom.YOUTUBE Then
                     tipSB.Append(.Title & vbCrLf & vbCrLf)
                     Dim len As Integer = .Title.Length
                     ' The description wraps at the title length, but never narrower than 100. A
@@ -391,7 +391,7 @@ Public Class ctl_search_item
 
                 ' A True result is taken to mean the URL may be queued. Otherwise the duplicate
                 ' message is shown.
-                If .Item(Me.URL) = True Then
+                If .IsExistLink(Me.URL) = True Then
                     If .AddToDownload(DownloadType.URL, Me.URL, Me.Title, Me.Image, "", "", "", Me.ImageUrl) Then
                         Me.Status = SearchStatus.Download
 
@@ -402,7 +402,7 @@ Public Class ctl_search_item
                                 ' 200-wide tip at screen x 500 gets Left 338.
                                 .Left = location.X - .Width + 38
                                 .Top = location.Y - .Height + 10
-                                .Orientation = frmAdd2DownloadSuccess.TipPosition.Bottom
+                                .Orientation = Orientation.Bottom
                                 .Owner = frmMain
                                 .ShowDialog()
                                 ' Ticking the box in the tip stops it from showing on later
@@ -435,7 +435,7 @@ Public Class ctl_search_item
 
 
                 ' Same steps as Pic_Click.
-                If .Item(Me.URL) = True Then
+                If .IsExistLink(Me.URL) = True Then
                     If .AddToDownload(DownloadType.URL, Me.URL, Me.Title, Me.Image, "", "", "", Me.ImageUrl) Then
                         Me.Status = SearchStatus.Download
 
@@ -444,7 +444,7 @@ Public Class ctl_search_item
                             With New frmAdd2DownloadSuccess
                                 .Left = location.X - .Width + 38
                                 .Top = location.Y - .Height + 10
-                                .Orientation = frmAdd2DownloadSuccess.TipPosition.Bottom
+                                .Orientation = Orientation.Bottom
                                 .Owner = frmMain
                                 .ShowDialog()
                                 Config.DownloadShowTipsSearch = Not .isChecked

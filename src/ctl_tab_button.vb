@@ -10,8 +10,8 @@ Public Class ctl_tab_button
         InitializeComponent()
         ' The fonts are set after InitializeComponent so that the designer's Tahoma settings do
         ' not overwrite them.
-        Me.lblTitle.Font = getFont(Me.lblTitle.Font, 9, 8)
-        Me.lblCount.Font = getFont(Me.lblCount.Font, 9, 7)
+        Me.lblTitle.Font = App.getFont(Me.lblTitle.Font, 9, 8)
+        Me.lblCount.Font = App.getFont(Me.lblCount.Font, 9, 7)
     End Sub
 
     Public Event MyClick As System.EventHandler
@@ -28,7 +28,7 @@ Public Class ctl_tab_button
             _TabType = value
             ' A value outside these four cases keeps the previous icon.
             Select Case _TabType
-                Case CurrentTab.Convert
+                Case CurrentTab.Converter
                     Me.picIcon.Image = My.Resources.Resources.convertico
                 Case CurrentTab.Download
                     Me.picIcon.Image = My.Resources.Resources.downloadico

@@ -1,4 +1,4 @@
-Imports ZenvitorVideo
+Imports ApowersoftVideo
 Public Class frmAdvancedVideoSearch
 
 #Region "Variables"

@@ -18,7 +18,7 @@ Public Class frmTrialReminder
         End If
 
         lblBenefits.Text = Lang.Benefits
-        Dim s As ArrayList = Zenvitor.CommUtilities.Lang.GetCommonLang("PurchaseBenefits", Config.Language)
+        Dim s As ArrayList = Apowersoft.CommUtilities.Lang.GetCommonLang("PurchaseBenefits", Config.Language)
 
         Dim x As Integer = 14
         Dim y As Integer = 17

@@ -1,5 +1,5 @@
 Imports System.Xml
-Imports ZenvitorVideo
+Imports ApowersoftVideo
 
 Partial Public Class frmVideoPreview
 

@@ -99,7 +99,7 @@ Public Class mySource
                     link.AutoSize = False
                     link.AutoEllipsis = True
                     link.Dock = DockStyle.Top
-                    link.Font = getFont(Me.Font, 8, 7)
+                    link.Font = App.getFont(Me.Font, 8, 7)
                     link.Text = s
 
                     link.TextAlign = ContentAlignment.MiddleLeft
@@ -125,7 +125,7 @@ Public Class mySource
                 .LinkBehavior = LinkBehavior.HoverUnderline
                 .Tag = False
                 .LinkColor = Color.Red
-                .Font = getFont(Me.Font, 8, 7)
+                .Font = App.getFont(Me.Font, 8, 7)
                 AddHandler .MouseEnter, AddressOf LinkLabelMouseEnter
                 AddHandler .LinkClicked, AddressOf LinkLabelLinkClicked
             End With

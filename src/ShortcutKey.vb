@@ -1,0 +1,6 @@
+Public Module ShortcutKey
+    Public Sub Enable()
+    End Sub
+    Public Sub Disable()
+    End Sub
+End Module

@@ -1,0 +1,3 @@
+Public Class frmAdultSection
+    Inherits Form
+End Class

@@ -1,0 +1,4 @@
+Public Class myFlowLayoutPanel
+    Inherits FlowLayoutPanel
+    Public Property ItemsType As CurrentTab = CurrentTab.Search
+End Class

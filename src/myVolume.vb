@@ -1,0 +1,4 @@
+Public Class myVolume
+    Inherits UserControl
+    Public Property Value As Integer = 0
+End Class
