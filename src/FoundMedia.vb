@@ -1,0 +1,47 @@
+''' <summary>
+''' Learns of media played elsewhere from the capture host and, as the Record settings say, tells of
+''' it (frmFoundMediaNotice) and queues it in the download list.
+''' </summary>
+Public Module FoundMedia
+
+    Public Sub Start()
+        AddHandler CaptureHost.MediaFound, AddressOf MediaFound
+        CaptureHost.Start()
+    End Sub
+
+    Public Sub [Stop]()
+        CaptureHost.Stop()
+        RemoveHandler CaptureHost.MediaFound, AddressOf MediaFound
+    End Sub
+
+    ''' <summary>
+    ''' False for media smaller than Config.RecordSizeKB, or of a type excluded while the exclusion
+    ''' is on (Config.RecordExcludeFileType, comma-separated, e.g. "swf, jpg").
+    ''' </summary>
+    Public Function IsWanted(ByVal url As String, ByVal size As Long) As Boolean
+        If size < Config.RecordSizeKB * 1024L Then Return False
+        If Config.RecordExcludeEnable Then
+            Dim type As String = IO.Path.GetExtension(New Uri(url).AbsolutePath).TrimStart("."c).ToLower
+            For Each excluded As String In Config.RecordExcludeFileType.ToLower.Split(","c)
+                If excluded.Trim.TrimStart("."c) = type Then Return False
+            Next
+        End If
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Raised on the capture host's thread; the work is done on the main window's.
+    ''' </summary>
+    Private Sub MediaFound(ByVal url As String, ByVal size As Long)
+        frmMain.BeginInvoke(New MethodInvoker(Sub() Notice(url, size)))
+    End Sub
+
+    Public Sub Notice(ByVal url As String, ByVal size As Long)
+        If Not IsWanted(url, size) Then Return
+        If Config.RecordShowMediaFoundNotice Then
+            Dim f As New frmFoundMediaNotice(url)
+            f.Show()
+        End If
+        If Config.RecordAutoStart Then frmMain.PanelDownload1.AddToDownload(DownloadType.Record, url, "")
+    End Sub
+End Module
