@@ -4,7 +4,13 @@
 ''' </summary>
 Public Module FoundMedia
 
+    ''' <summary>
+    ''' The main window, taken on its own thread: default form instances are per thread.
+    ''' </summary>
+    Private main As frmMain = Nothing
+
     Public Sub Start()
+        main = frmMain
         AddHandler CaptureHost.MediaFound, AddressOf MediaFound
         CaptureHost.Start()
     End Sub
@@ -33,7 +39,7 @@ Public Module FoundMedia
     ''' Raised on the capture host's thread; the work is done on the main window's.
     ''' </summary>
     Private Sub MediaFound(ByVal url As String, ByVal size As Long)
-        frmMain.BeginInvoke(New MethodInvoker(Sub() Notice(url, size)))
+        main.BeginInvoke(New MethodInvoker(Sub() Notice(url, size)))
     End Sub
 
     Public Sub Notice(ByVal url As String, ByVal size As Long)
