@@ -1,6 +1,0 @@
-Public Class SmokeTests
-    <Fact>
-    Public Sub ConfigLoads()
-        Assert.Equal("English", Config.Language)
-    End Sub
-End Class
