@@ -133,29 +133,125 @@ Public Class Lang
     Public Shared Property btnStop As String = "btnStop"
     Public Shared Property btnRemove As String = "btnRemove"
 
+    ''' <summary>
+    ''' Loads Config.Language on first use, so the texts are there before any window asks.
+    ''' </summary>
+    Shared Sub New()
+        Load(Config.Language)
+    End Sub
+
     Public Class LanguageInfo
         Public Property DisplayName As String = ""
         Public Property FileSafeName As String = ""
         Public Property Image As Image = Nothing
     End Class
 
+    ''' <summary>
+    ''' One entry per language file in Config.dirLanguage, sorted by file name; its flag is the
+    ''' resource of the file's name.
+    ''' </summary>
     Public Shared ReadOnly Property Languages As List(Of LanguageInfo)
         Get
-            Return New List(Of LanguageInfo)
+            Dim list As New List(Of LanguageInfo)
+            For Each file As String In IO.Directory.GetFiles(Config.dirLanguage, "*.xml").OrderBy(Function(f) f)
+                Dim xml As New XmlDocument
+                xml.Load(file)
+                Dim name As String = IO.Path.GetFileNameWithoutExtension(file)
+                list.Add(New LanguageInfo With {.DisplayName = xml.DocumentElement.GetAttribute("name"), .FileSafeName = name,
+                                                .Image = TryCast(My.Resources.ResourceManager.GetObject(name), Image)})
+            Next
+            Return list
         End Get
     End Property
 
+    ''' <summary>
+    ''' Loads the language and re-texts every open window through its ChangeLanguageText.
+    ''' </summary>
     Public Shared Sub ChangeLanguage(ByVal name As String)
+        Load(name)
+        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList
+            Dim m As Reflection.MethodInfo = frm.GetType.GetMethod("ChangeLanguageText", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic, Nothing, Type.EmptyTypes, Nothing)
+            If m IsNot Nothing Then m.Invoke(frm, Nothing)
+        Next
     End Sub
 
+    ''' <summary>
+    ''' Reads Config.dirLanguage\name.xml: a Language element whose name attribute is the display
+    ''' name, holding one element per text, named as the member it sets. Members the file lacks keep
+    ''' their text; a file that can't be read is logged and changes nothing.
+    ''' </summary>
+    Private Shared Sub Load(ByVal name As String)
+        Try
+            Dim xml As New XmlDocument
+            xml.Load(Config.dirLanguage & "\" & name & ".xml")
+            For Each node As XmlNode In xml.SelectNodes("/Language/*")
+                Dim p As Reflection.PropertyInfo = GetType(Lang).GetProperty(node.Name, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static)
+                If p IsNot Nothing AndAlso p.PropertyType Is GetType(String) Then p.SetValue(Nothing, node.InnerText)
+            Next
+        Catch ex As Exception
+            Tools.log(ex.ToString, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Places controls after their texts changed length. Nothing entries are skipped.
+    ''' </summary>
     Public Class Layout
+        ''' <summary>
+        ''' Space between two controls on one line.
+        ''' </summary>
+        Private Const Gap As Integer = 6
+        ''' <summary>
+        ''' Space between the last button and the right edge of the window frame's padding.
+        ''' </summary>
+        Private Const WindowMargin As Integer = 10
+
+        ''' <summary>
+        ''' Places each control right after the one before it, on the same line.
+        ''' </summary>
         Public Shared Sub d(ByVal ParamArray controls As Control())
+            Dim previous As Control = Nothing
+            For Each c As Control In controls
+                If c Is Nothing Then Continue For
+                If previous IsNot Nothing Then c.Left = previous.Right + Gap
+                previous = c
+            Next
         End Sub
+
+        ''' <summary>
+        ''' Moves the controls after the first one together, so the second one sits right after the
+        ''' first; they keep their places relative to each other.
+        ''' </summary>
         Public Shared Sub MoveRight(ByVal ParamArray controls As Control())
+            Dim rest As List(Of Control) = controls.Skip(1).Where(Function(c) c IsNot Nothing).ToList
+            If controls(0) Is Nothing OrElse rest.Count = 0 Then Return
+            Dim shift As Integer = controls(0).Right + Gap - rest(0).Left
+            For Each c As Control In rest
+                c.Left += shift
+            Next
         End Sub
+
+        ''' <summary>
+        ''' Lines the controls up leftwards from reference's right edge, the first rightmost.
+        ''' </summary>
         Public Shared Sub Align2Right(ByVal reference As Control, ByVal ParamArray controls As Control())
+            LineUpLeftwards(reference.Right, controls)
         End Sub
+
+        ''' <summary>
+        ''' Lines the controls up leftwards from the right edge of window, the myForm frame that
+        ''' fills the dialog, inside its padding; the first is rightmost.
+        ''' </summary>
         Public Shared Sub Align2RightWindow(ByVal window As Control, ByVal ParamArray controls As Control())
+            LineUpLeftwards(window.Right - window.Padding.Right - WindowMargin, controls)
+        End Sub
+
+        Private Shared Sub LineUpLeftwards(ByVal right As Integer, ByVal controls As Control())
+            For Each c As Control In controls
+                If c Is Nothing Then Continue For
+                c.Left = right - c.Width
+                right = c.Left - Gap
+            Next
         End Sub
     End Class
 End Class

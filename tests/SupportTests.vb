@@ -1,0 +1,94 @@
+Imports System.IO
+Imports System.Reflection
+
+Public Class SupportTests
+
+    <Fact>
+    Public Sub WriteINI_ReplacesInItsSectionAndAddsKeysAndSections()
+        Dim folder As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N"))
+        Dim file As String = Path.Combine(folder, "config.ini")
+        Try
+            ini.WriteINI("Main", "A", "1", file)
+            ini.WriteINI("Main", "B", "2", file)
+            ini.WriteINI("Other", "A", "3", file)
+            ini.WriteINI("Main", "A", "4", file)
+            ini.WriteINI("Main", "A ", "5", file)
+            ini.WriteINI("Main", "A ", "6", file)
+            Assert.Equal({"[Main]", "A=4", "B=2", "A =6", "[Other]", "A=3"}, IO.File.ReadAllLines(file))
+        Finally
+            Directory.Delete(folder, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Layout_PlacesControlsAndSkipsNothing()
+        Dim a As New Panel With {.Left = 10, .Width = 50}
+        Dim b As New Panel With {.Width = 30}
+        Dim c As New Panel With {.Width = 20}
+        Lang.Layout.d(a, Nothing, b, c)
+        Assert.Equal({66, 102}, {b.Left, c.Left})
+
+        Lang.Layout.Align2Right(New Panel With {.Left = 100, .Width = 200}, b, Nothing, c)
+        Assert.Equal({270, 244}, {b.Left, c.Left})
+
+        Lang.Layout.Align2RightWindow(New Panel With {.Width = 400, .Padding = New Padding(2)}, b, c)
+        Assert.Equal({358, 332}, {b.Left, c.Left})
+
+        Lang.Layout.MoveRight(a, Nothing, c, b)
+        Assert.Equal({66, 92}, {c.Left, b.Left})
+    End Sub
+
+    Private Class LanguageForm
+        Inherits Form
+        Private Sub ChangeLanguageText()
+            Text = Lang.btnCancel
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub ChangeLanguage_LoadsTheFileAndRetextsOpenWindows()
+        ' The test host starts from the SDK's folder; the language files are beside this assembly.
+        Config.dirLanguage = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Lang")
+        Dim german As Lang.LanguageInfo = Lang.Languages.Single(Function(l) l.FileSafeName = "German")
+        Assert.Equal("Deutsch", german.DisplayName)
+        Assert.NotNull(german.Image)
+        Using frm As New LanguageForm
+            frm.Show()
+            Lang.ChangeLanguage("German")
+            Assert.Equal("Abbrechen", frm.Text)
+            Lang.ChangeLanguage("English")
+            Assert.Equal("Cancel", frm.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub IsValidEmail_ChecksFormAndLength()
+        Assert.True(Tools.IsValidEmail("user.name@mail.example", 255))
+        Assert.False(Tools.IsValidEmail("user@mail", 255))
+        Assert.False(Tools.IsValidEmail("user@mail.example", 10))
+    End Sub
+
+    <Fact>
+    Public Sub MsgBox_RegisterButtonReturnsRetry()
+        Dim shown As String = Nothing
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim frm As Form = Application.OpenForms.OfType(Of frmMessage).FirstOrDefault
+                                   If frm Is Nothing Then Return
+                                   timer.Stop()
+                                   shown = frm.Controls("lblMessage").Text
+                                   Press(frm.Controls("btnRegister"))
+                               End Sub
+        timer.Start()
+        Assert.Equal(DialogResult.Retry, Tools.MsgBox.Show("Register first", MsgboxType.Critical, False, True))
+        Assert.Equal("Register first", shown)
+    End Sub
+
+    ''' <summary>
+    ''' Raises the button's MyClick, as a click on it does.
+    ''' </summary>
+    Private Shared Sub Press(ByVal button As Control)
+        Dim handlers As [Delegate] = GetType(ctl_button).GetField("MyClickEvent", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(button)
+        handlers.DynamicInvoke(button, EventArgs.Empty)
+    End Sub
+End Class
