@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The video editing window. Its layout is in frmEditVideo.Designer.vb; nothing opens it yet.
 ''' </summary>
-Partial Class frmEditVideo
+Public Class frmEditVideo
 
     Public Sub New()
         InitializeComponent()
