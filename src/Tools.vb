@@ -23,7 +23,8 @@ Public Module Tools
     Public Class MsgBox
         ''' <summary>
         ''' Shows the program's message window, modal and owned by the active window. With
-        ''' offerRegister it also has a Register button, which returns Retry; OK returns OK.
+        ''' offerRegister it also has a Register button, which returns Retry; OK returns OK, and a
+        ''' query's Cancel returns Cancel.
         ''' unused has no effect: every caller passes False.
         ''' </summary>
         Public Shared Function Show(ByVal text As String, ByVal type As MsgboxType, Optional ByVal unused As Boolean = False, Optional ByVal offerRegister As Boolean = False) As DialogResult

@@ -192,15 +192,15 @@ Public Class ctl_download_item
     End Sub
 
     ''' <summary>
-    ''' Runs one of the helper programs next to the program and logs what it prints; a failure
-    ''' throws with its last line.
+    ''' Runs one of the helper programs next to the program's files and logs what it prints; a
+    ''' failure throws with its last line.
     ''' </summary>
     Private Sub RunProgram(ByVal name As String, ByVal args As String)
         AddLog(name & " " & args)
         Dim lastLine As String = ""
         program = New Process
         With program.StartInfo
-            .FileName = Application.StartupPath & "\" & name
+            .FileName = AppDomain.CurrentDomain.BaseDirectory & name
             .Arguments = args
             .UseShellExecute = False
             .CreateNoWindow = True

@@ -40,7 +40,6 @@ Public Class frmMain
             End Using
         End If
 
-        Lang.ChangeLanguage(Config.Language)
         Reg.Init()
         Func.AV = New ApowersoftVideo.ApowersoftVideo
         Me.Icon = App.appLogo
@@ -52,7 +51,8 @@ Public Class frmMain
         PanelSettings1.Init()
         PanelReg1.Init()
         MyUpdate1.Init()
-        ChangeLanguageText()
+        ' Re-texts this window too, and so its panels.
+        Lang.ChangeLanguage(Config.Language)
         ChangeTab(CurrentTab.Search)
         FoundMedia.Start()
     End Sub

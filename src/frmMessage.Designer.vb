@@ -9,6 +9,7 @@ Partial Class frmMessage
         Me.MyForm1 = New YouTubeDownloaderSuite.myForm()
         Me.btnOK = New YouTubeDownloaderSuite.ctl_button()
         Me.btnRegister = New YouTubeDownloaderSuite.ctl_button()
+        Me.btnCancel = New YouTubeDownloaderSuite.ctl_button()
         CType(Me.picIcon, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -53,12 +54,21 @@ Partial Class frmMessage
         Me.btnRegister.Size = New System.Drawing.Size(75, 24)
         Me.btnRegister.Title = "Register"
         '
+        'btnCancel
+        '
+        Me.btnCancel.BackColor = Me.btnOK.BackColor
+        Me.btnCancel.ForeColor = Me.btnOK.ForeColor
+        Me.btnCancel.Location = New System.Drawing.Point(289, 151)
+        Me.btnCancel.Name = "btnCancel"
+        Me.btnCancel.Size = New System.Drawing.Size(75, 24)
+        Me.btnCancel.Title = "Cancel"
+        '
         'frmMessage
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(234, Byte), Integer), CType(CType(234, Byte), Integer), CType(CType(234, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(467, 186)
-        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.btnRegister, Me.btnOK, Me.lblMessage, Me.picIcon, Me.MyForm1})
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.btnCancel, Me.btnRegister, Me.btnOK, Me.lblMessage, Me.picIcon, Me.MyForm1})
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "frmMessage"
@@ -73,4 +83,5 @@ Partial Class frmMessage
     Friend WithEvents MyForm1 As YouTubeDownloaderSuite.myForm
     Friend WithEvents btnOK As YouTubeDownloaderSuite.ctl_button
     Friend WithEvents btnRegister As YouTubeDownloaderSuite.ctl_button
+    Friend WithEvents btnCancel As YouTubeDownloaderSuite.ctl_button
 End Class

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The program's message window, shown by Tools.MsgBox.Show. OK closes it with OK; Register,
-''' shown only when asked for, closes it with Retry.
+''' shown only when asked for, closes it with Retry; Cancel, shown for a query, with Cancel.
 ''' </summary>
 Public Class frmMessage
 
@@ -12,17 +12,23 @@ Public Class frmMessage
         ' Indexed by MsgboxType: Critical, Information, Query.
         picIcon.Image = {SystemIcons.Error, SystemIcons.Information, SystemIcons.Question}(type).ToBitmap
         btnRegister.Visible = offerRegister
+        btnCancel.Visible = (type = MsgboxType.Query)
         ChangeLanguageText()
     End Sub
 
     Private Sub ChangeLanguageText()
         btnOK.Title = Lang.btnOK
         btnRegister.Title = Lang.btnRegister
-        Lang.Layout.Align2RightWindow(MyForm1, btnOK, btnRegister)
+        btnCancel.Title = Lang.btnCancel
+        Lang.Layout.Align2RightWindow(MyForm1, If(btnCancel.Visible, btnCancel, Nothing), btnOK, If(btnRegister.Visible, btnRegister, Nothing))
     End Sub
 
-    Private Sub Button_MyClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOK.MyClick, btnRegister.MyClick
-        Me.DialogResult = If(sender Is btnRegister, Windows.Forms.DialogResult.Retry, Windows.Forms.DialogResult.OK)
+    Private Sub Button_MyClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOK.MyClick, btnRegister.MyClick, btnCancel.MyClick
+        If sender Is btnRegister Then
+            Me.DialogResult = Windows.Forms.DialogResult.Retry
+        Else
+            Me.DialogResult = If(sender Is btnCancel, Windows.Forms.DialogResult.Cancel, Windows.Forms.DialogResult.OK)
+        End If
     End Sub
 
 End Class

@@ -189,11 +189,3 @@ Namespace Converter.Profile
     Public Class ProfileInfo
     End Class
 End Namespace
-
-Public Class CaptureHost
-    Public Shared Event MediaFound(ByVal url As String, ByVal size As Long)
-    Public Shared Sub Start()
-    End Sub
-    Public Shared Sub [Stop]()
-    End Sub
-End Class

@@ -27,6 +27,7 @@ Public Module UI
         Server = WebServer.Start(0, IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data"))
         Net.WebRequest.DefaultWebProxy = New Net.WebProxy("127.0.0.1", Server.Port)
         Config.AppCloseConfirm = False
+        Config.dirLanguage = AppDomain.CurrentDomain.BaseDirectory & "Lang"
 
         Dim ready As New ManualResetEvent(False)
         Dim t As New Thread(Sub()
@@ -40,7 +41,7 @@ Public Module UI
         t.IsBackground = True
         Answer(Of frmTrialReminder)(Sub(f) f.DialogResult = DialogResult.OK)
         t.Start()
-        ready.WaitOne()
+        If Not ready.WaitOne(60000) Then Throw New TimeoutException("the main window did not start")
         WaitFor(Function() Not Application.OpenForms.OfType(Of frmTrialReminder).Any)
         Return mainWindow
     End Function
