@@ -164,12 +164,12 @@ Public Class PanelSearch
                             frmMain.NavSearch.Count = SearchResult.TotalResults
 
                             ' Paging buttons are only live when the total exceeds the items shown.
-                            ' Next is disabled once ItemsPerPage * NextPage passes TotalResults.
-                            ' For example, 20 per page, NextPage 3 and 50 results gives 60 > 50,
-                            ' so Next is off. Cached and RSS results set TotalResults to 0 or to
-                            ' the entry count, so both buttons end up disabled.
+                            ' Next is disabled once the pages up to this one hold every result.
+                            ' For example, 20 per page, page 2 and 50 results gives 40 < 50, so
+                            ' Next is on for page 3. Cached and RSS results set TotalResults to 0
+                            ' or to the entry count, so both buttons end up disabled.
                             If TotalResultCount > .Controls.Count Then
-                                If SearchResult.ItemsPerPage * SearchResult.NextPage > SearchResult.TotalResults Then
+                                If SearchResult.ItemsPerPage * SearchResult.CurrentPage >= SearchResult.TotalResults Then
                                     btnNextPage.isEnabled = False
                                 Else
                                     btnNextPage.isEnabled = True
@@ -304,8 +304,9 @@ Public Class PanelSearch
                 End If
             Next
 
-            ' Still inside isInit, so restoring the selection does not trigger GetVideoFromRss.
-            .SelectedIndex = last_index
+            ' Still inside isInit, so restoring the selection does not trigger GetVideoFromRss. An
+            ' adult channel hidden by the rebuild gives way to the last channel left.
+            .SelectedIndex = Math.Min(last_index, .Items.Count - 1)
         End With
         isInit = False
     End Sub

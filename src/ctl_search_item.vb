@@ -43,7 +43,11 @@ Public Class ctl_search_item
         Select Case ActionType
             Case "load_image"
                 Me.Pic.Image = Me.Image
-                Me.Image.Save(Config.dirCacheSearchVideoImage & "\" & Tools.Base64.Encoder(Me.ImageUrl))
+                ' Saved through a managed stream: libgdiplus takes a file name as it is, backslashes
+                ' and all.
+                Using fs As IO.Stream = IO.File.Create(Config.dirCacheSearchVideoImage & "\" & Tools.Base64.Encoder(Me.ImageUrl))
+                    Me.Image.Save(fs, Me.Image.RawFormat)
+                End Using
         End Select
     End Sub
 
