@@ -394,6 +394,7 @@ Public Class Config
             ini.WriteINI("Convert", "DeleteConfirm", ConvertDeleteConfirm, fileConfig)
             ini.WriteINI("Convert", "StopConfirm", ConvertStopConfirm, fileConfig)
             ini.WriteINI("Convert", "OpenFolder", ConvertOpenFolder, fileConfig)
+            ini.WriteINI("Convert", "FinishedPrompt", ConvertFinishedPrompt, fileConfig)
             ini.WriteINI("Convert", "Output", ConvertPath, fileConfig)
             ini.WriteINI("Convert", "ProfileFormat", ConvertProfileFormat, fileConfig)
             ini.WriteINI("Convert", "PresetName", ConvertPresetName, fileConfig)

@@ -180,6 +180,10 @@ Public Class PanelSettings
         Config.AppCloseConfirm = Me.cbGeneralConfirmBeforeExiting.Checked
     End Sub
 
+    Private Sub cbGeneralShowShareButtons_CheckedChanged(ByVal send As Object, ByVal e As System.EventArgs) Handles cbGeneralShowShareButtons.CheckedChanged
+        Config.AppShowShareButtons = cbGeneralShowShareButtons.Checked
+    End Sub
+
     Private Sub txtDownloadOutput_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDownloadOutput.TextChanged
         Config.DownloadPath = txtDownloadOutput.Text
     End Sub

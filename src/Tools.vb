@@ -78,7 +78,10 @@ Public Module Tools
     ''' </summary>
     Public Sub OpenWebsite(ByVal url As String)
         Try
-            Process.Start(New ProcessStartInfo(url) With {.UseShellExecute = True})
+            Dim info As New ProcessStartInfo(url) With {.UseShellExecute = True}
+            ' Mono's shell execute never reaches its xdg-open fallback on Linux, so it is named here.
+            If Environment.OSVersion.Platform = PlatformID.Unix Then info = New ProcessStartInfo("xdg-open", """" & url & """")
+            Process.Start(info)
         Catch ex As Exception
             log(ex.ToString, True)
         End Try
