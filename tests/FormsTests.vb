@@ -4,6 +4,7 @@ Imports System.Reflection
 ''' The windows and controls that nothing opens yet must open cleanly; the small dialogs give their
 ''' answers; the flat button clicks only while enabled.
 ''' </summary>
+<Collection("Program")>
 Public Class FormsTests
 
     Private Shared Sub ClickOn(ByVal c As Control)

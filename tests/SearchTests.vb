@@ -6,6 +6,7 @@ Imports System.Text.RegularExpressions
 ''' options, the recommended channels, links typed into the search box, queueing results, the
 ''' preview, and the results kept for the next start.
 ''' </summary>
+<Collection("Program")>
 Public Class SearchTests
     Implements IDisposable
 

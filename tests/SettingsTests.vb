@@ -5,6 +5,7 @@ Imports System.Reflection
 ''' Settings, registration, about, update check, news box, trial reminder and closing, used on the
 ''' shared main window as a user would.
 ''' </summary>
+<Collection("Program")>
 Public Class SettingsTests
     Implements IDisposable
 
@@ -79,26 +80,9 @@ Public Class SettingsTests
         Return Nothing
     End Function
 
-    ''' <summary>
-    ''' The shared main window. UI.Main points Config.dirLanguage at BaseDirectory &amp; "Lang", which
-    ''' lacks the separator under Mono's test host; so the language files are pointed at here and the
-    ''' settings page loaded again, as a start that finds them does.
-    ''' </summary>
-    Private Shared Function MainWindow() As frmMain
-        Dim m As frmMain = UI.Main()
-        If UI.Run(Function() m.PanelSettings1.cbbLanguage.Items.Count = 0) Then
-            Config.dirLanguage = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Lang")
-            UI.Run(Sub()
-                       m.PanelSettings1.Init()
-                       Lang.ChangeLanguage(Config.Language)
-                   End Sub)
-        End If
-        Return m
-    End Function
-
     <Fact>
     Public Sub LanguageSwitchRetextsEveryOpenWindowAndTheFlag()
-        Dim main As frmMain = MainWindow()
+        Dim main As frmMain = UI.Main()
         Dim s As PanelSettings = main.PanelSettings1
         Dim other As frmCloseAction = UI.Run(Function() New frmCloseAction)
         UI.Run(Sub()
@@ -125,7 +109,7 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub EveryOptionReachesConfigAndConfigIni()
-        Dim main As frmMain = MainWindow()
+        Dim main As frmMain = UI.Main()
         Dim s As PanelSettings = main.PanelSettings1
         Dim boxes As New Dictionary(Of CheckBox, String) From {
             {s.cbGeneralConfirmBeforeExiting, "Main/CloseConfirm"}, {s.cbGeneralShowShareButtons, "Main/ShowShareButton"},
@@ -174,7 +158,7 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub BrowseAndOpenBothOutputFolders()
-        Dim s As PanelSettings = MainWindow().PanelSettings1
+        Dim s As PanelSettings = UI.Main().PanelSettings1
         Dim oldPaths As String() = {Config.DownloadPath, Config.ConvertPath}
         Try
             For Each name As String In {"Download", "Convert"}
@@ -206,7 +190,7 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub AdultSwitchRebuildsTheSiteListAndTheChannels()
-        Dim main As frmMain = MainWindow()
+        Dim main As frmMain = UI.Main()
         Dim adultShown As Func(Of Boolean()) =
             Function()
                 Dim sites As Panel = Find(Of CustomComboBox.CustomComboBox)(main.PanelDownload1.MySource1, "customComboBox1").DropDownControl
@@ -225,7 +209,7 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub RegistrationChecksTheAddressIsRefusedAndBuyNowOpensThePurchaseLink()
-        Dim main As frmMain = MainWindow()
+        Dim main As frmMain = UI.Main()
         Dim panel As PanelReg = main.PanelReg1
         Dim messages As New List(Of String)
         ' Fills in the form and presses Register; True when Register was enabled.
@@ -256,7 +240,7 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub AboutShowsTheProgramAndOpensTheWebsite()
-        Dim main As frmMain = MainWindow()
+        Dim main As frmMain = UI.Main()
         Dim about As PanelAbout = main.PanelAbout1
         UI.Run(Sub() ClickLink(main.MyUpdate1.llVer))
         Assert.Equal({"True", App.Name, App.Version, App.Copyright, App.Website, Lang.commUnregistered},
@@ -283,7 +267,7 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub UpdateCheckTellsOfANewerVersionAlwaysAndOfTheSameOnlyWhenAsked()
-        Dim main As frmMain = MainWindow()
+        Dim main As frmMain = UI.Main()
         Dim server As WebServer = UpdateServer("9.9.9")
         UseProxy(server)
         Try
@@ -299,7 +283,7 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub NewsBoxListsTheFeedOpensALinkAndCloses()
-        Dim main As frmMain = MainWindow()
+        Dim main As frmMain = UI.Main()
         Dim news As ctl_get_latest_news = main.Ctl_get_latest_news1
         UI.WaitFor(Function() news.Visible)
         Dim links As List(Of LinkLabel) = UI.Run(Function() news.Controls.OfType(Of LinkLabel).ToList)
@@ -312,7 +296,7 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub NewsFeedThatFailsLeavesTheBoxHidden()
-        Dim main As frmMain = MainWindow()
+        Dim main As frmMain = UI.Main()
         Dim news As ctl_get_latest_news = Nothing
         Dim server As WebServer = UpdateServer("0.0.1")
         UseProxy(server)
@@ -333,7 +317,7 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub TrialReminderOffersPurchaseRegistrationOrNo()
-        Dim main As frmMain = MainWindow()
+        Dim main As frmMain = UI.Main()
         Dim shown As String() = Nothing
         Dim showReminder As Action = Sub()
                                          Using f As New frmTrialReminder
@@ -367,7 +351,7 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub ClosingGoesToTheTrayAsChosenAndStopsAskingWhenToldTo()
-        Dim main As frmMain = MainWindow()
+        Dim main As frmMain = UI.Main()
         Config.AppCloseConfirm = True
         Try
             CloseMain(Sub(f)
@@ -390,7 +374,7 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub ClosingCancelsOrExitsAndExitSavesTheSettings()
-        Dim main As frmMain = MainWindow()
+        Dim main As frmMain = UI.Main()
         Dim exits As Integer = 0
         ' Keeps the shared window alive where the program would end: counts the exit instead.
         Dim keepAlive As New FormClosingEventHandler(Sub(sender, e)

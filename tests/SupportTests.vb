@@ -1,6 +1,7 @@
 Imports System.IO
 Imports System.Reflection
 
+<Collection("Program")>
 Public Class SupportTests
 
     <Fact>
@@ -47,8 +48,6 @@ Public Class SupportTests
 
     <Fact>
     Public Sub ChangeLanguage_LoadsTheFileAndRetextsOpenWindows()
-        ' The test host starts from the SDK's folder; the language files are beside this assembly.
-        Config.dirLanguage = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Lang")
         Dim german As Lang.LanguageInfo = Lang.Languages.Single(Function(l) l.FileSafeName = "German")
         Assert.Equal("Deutsch", german.DisplayName)
         Assert.NotNull(german.Image)

@@ -27,7 +27,7 @@ Public Module UI
         Server = WebServer.Start(0, IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data"))
         Net.WebRequest.DefaultWebProxy = New Net.WebProxy("127.0.0.1", Server.Port)
         Config.AppCloseConfirm = False
-        Config.dirLanguage = AppDomain.CurrentDomain.BaseDirectory & "Lang"
+        Config.dirLanguage = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Lang")
 
         Dim ready As New ManualResetEvent(False)
         Dim t As New Thread(Sub()
@@ -98,3 +98,18 @@ Public Module UI
         Return Run(Function() Application.OpenForms.OfType(Of T).ToList)
     End Function
 End Module
+
+''' <summary>
+''' Every test class is in this collection, so the program starts, in its own folder, before any
+''' test touches its settings.
+''' </summary>
+<CollectionDefinition("Program")>
+Public Class ProgramCollection
+    Implements ICollectionFixture(Of ProgramFixture)
+End Class
+
+Public Class ProgramFixture
+    Public Sub New()
+        UI.Main()
+    End Sub
+End Class
