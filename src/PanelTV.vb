@@ -12,7 +12,7 @@ Public Class PanelTV
     ''' </summary>
     Public Sub Init()
         Try
-            If Not IO.File.Exists(Config.fileTVList) Then IO.File.Copy(AppDomain.CurrentDomain.BaseDirectory & "tv-list.xml", Config.fileTVList)
+            If Not IO.File.Exists(Config.fileTVList) Then IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "tv-list.xml"), Config.fileTVList)
             channels.Clear()
             For Each x As XElement In XElement.Load(Config.fileTVList).Elements("channel")
                 channels.Add(New YTD.LiveTVInfo With {.title = x.@title, .language = x.@language, .link = x.@link, .swfUrl = x.@swfUrl, .advanced = x.@advanced, .pageUrl = x.@pageUrl, .playPath = x.@playPath})

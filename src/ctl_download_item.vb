@@ -100,10 +100,11 @@ Public Class ctl_download_item
     End Sub
 
     ''' <summary>
-    ''' Status changes of the worker thread go through the UI thread.
+    ''' Status changes of the worker thread go through the UI thread. An item taken out of the list
+    ''' is disposed while its worker stops: that worker tells no one.
     ''' </summary>
     Private Sub SetStatus(ByVal value As DownloadStatus)
-        BeginInvoke(New MethodInvoker(Sub() Status = value))
+        If Not IsDisposed Then BeginInvoke(New MethodInvoker(Sub() If Not IsDisposed Then Status = value))
     End Sub
 
     Public Sub StartDownload()
@@ -200,7 +201,7 @@ Public Class ctl_download_item
         Dim lastLine As String = ""
         program = New Process
         With program.StartInfo
-            .FileName = AppDomain.CurrentDomain.BaseDirectory & name
+            .FileName = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, name)
             .Arguments = args
             .UseShellExecute = False
             .CreateNoWindow = True
@@ -231,8 +232,12 @@ Public Class ctl_download_item
         End If
     End Sub
 
+    ''' <summary>
+    ''' Raised once the click is over: the removal disposes this item, and the button still handles
+    ''' its mouse-up after the click.
+    ''' </summary>
     Private Sub btnRemove_MyClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRemove.MyClick
-        RaiseEvent RemoveClicked(Me)
+        BeginInvoke(New MethodInvoker(Sub() RaiseEvent RemoveClicked(Me)))
     End Sub
 
     Private Sub llOpenFolder_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llOpenFolder.LinkClicked

@@ -42,7 +42,7 @@ Partial Class ctl_tv_item
         Me.lblTitle.ForeColor = System.Drawing.Color.Black
         Me.lblTitle.Location = New System.Drawing.Point(7, 4)
         Me.lblTitle.Name = "lblTitle"
-        Me.lblTitle.Size = New System.Drawing.Size(150, 13)
+        Me.lblTitle.Size = New System.Drawing.Size(150, 14)
         Me.lblTitle.TabIndex = 0
         Me.lblTitle.Text = "title"
         '
@@ -52,7 +52,7 @@ Partial Class ctl_tv_item
         Me.lblLanguage.ForeColor = System.Drawing.Color.DimGray
         Me.lblLanguage.Location = New System.Drawing.Point(8, 18)
         Me.lblLanguage.Name = "lblLanguage"
-        Me.lblLanguage.Size = New System.Drawing.Size(149, 13)
+        Me.lblLanguage.Size = New System.Drawing.Size(149, 14)
         Me.lblLanguage.TabIndex = 1
         Me.lblLanguage.Text = "title"
         '

@@ -131,7 +131,7 @@ Public Class ctl_tv_item
         outputFullName = String.Format("{0}\{1}-{2}.flv", Config.DownloadPath, Tools.RemoveInvalidChars(TVInfo.title), Tools.GetAutoNameFromTime(False))
 
 
-        Dim ytd As String = Application.StartupPath & "\" & Func.RTMPDump
+        Dim ytd As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, Func.RTMPDump)
         Dim playPath As String = TVInfo.playPath
         If playPath <> "" Then
             playPath = " -y " + QuoteArgument(playPath)

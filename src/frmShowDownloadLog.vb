@@ -8,9 +8,10 @@ Public Class frmShowDownloadLog
 
 #Region "'   Move "
 
-    Public Declare Function ReleaseCapture Lib "user32.dll" () As Boolean
-    Public Declare Function SendMessage Lib "user32.dll" (ByVal hwnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Boolean
-    Private Const WM_SYSCOMMAND As Integer = &H112
+    ''' <summary>
+    ''' Where the resize grip was pressed, inside the grip.
+    ''' </summary>
+    Private resizeFrom As Point
 
 #End Region
 
@@ -136,13 +137,16 @@ Public Class frmShowDownloadLog
 
 #Region "'   Resize "
 
+    ''' <summary>
+    ''' The grip drags the bottom-right corner itself: Windows' own sizing loop (user32) isn't there
+    ''' under Mono. The grip keeps the mouse captured while the button is down.
+    ''' </summary>
     Private Sub btnResize_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnResize.MouseDown
-        ' The press gives the picture box mouse capture, which must be released so the system
-        ' sizing loop gets the mouse.
-        ReleaseCapture()
-        ' &HF008 is SC_SIZE (&HF000) plus 8, the bottom-right edge, so Windows runs its own resize
-        ' drag from that corner.
-        SendMessage(Handle, WM_SYSCOMMAND, &HF008, 0)
+        resizeFrom = e.Location
+    End Sub
+
+    Private Sub btnResize_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnResize.MouseMove
+        If e.Button = MouseButtons.Left Then Size = New Size(Width + e.X - resizeFrom.X, Height + e.Y - resizeFrom.Y)
     End Sub
 
 #End Region
