@@ -55,6 +55,9 @@ Public Module Tools
             Play(Media.SystemSounds.Asterisk)
         End Sub
         Private Shared Sub Play(ByVal sound As Media.SystemSound)
+            ' Without a sound card Mono's player spins on a thread-pool thread for good, and enough
+            ' of them stall the web requests, which need that pool; so Linux plays only with one.
+            If Environment.OSVersion.Platform = PlatformID.Unix AndAlso Not Directory.Exists("/dev/snd") Then Return
             Try
                 sound.Play()
             Catch

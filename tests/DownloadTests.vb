@@ -4,6 +4,7 @@ Imports System.Reflection
 ''' The download list, the format choice, MP3, Live TV and found media, used through the panels of
 ''' the running main window. Each test uses links of its own and takes its items out again.
 ''' </summary>
+<Collection("Program")>
 Public Class DownloadTests
 
     Private Shared ReadOnly Property Panel As PanelDownload

@@ -41,6 +41,10 @@ Public Class FormsTests
 
     <Fact>
     Public Sub FormsAndControlsWithoutOpenerOpen()
+        UI.Run(AddressOf OpenWithoutError)
+    End Sub
+
+    Private Shared Sub OpenWithoutError()
         Dim errors As New List(Of Exception)
         Dim onError As New Threading.ThreadExceptionEventHandler(Sub(s, e) errors.Add(e.Exception))
         AddHandler Application.ThreadException, onError
@@ -65,10 +69,10 @@ Public Class FormsTests
 
     <Fact>
     Public Sub DialogsGiveTheirAnswers()
-        Assert.Equal(DialogResult.OK, Answer(New frmAdultSection, "btnOK"))
-        Assert.Equal(DialogResult.Cancel, Answer(New frmAdultSection, "btnCancel"))
+        Assert.Equal(DialogResult.OK, UI.Run(Function() Answer(New frmAdultSection, "btnOK")))
+        Assert.Equal(DialogResult.Cancel, UI.Run(Function() Answer(New frmAdultSection, "btnCancel")))
         Dim tip As New frmAdd2DownloadSuccess
-        Answer(tip, "cbDontShow", "btnOK")
+        UI.Run(Function() Answer(tip, "cbDontShow", "btnOK"))
         Assert.True(tip.isChecked)
     End Sub
 

@@ -51,13 +51,17 @@ Public Class SupportTests
         Dim german As Lang.LanguageInfo = Lang.Languages.Single(Function(l) l.FileSafeName = "German")
         Assert.Equal("Deutsch", german.DisplayName)
         Assert.NotNull(german.Image)
-        Using frm As New LanguageForm
-            frm.Show()
-            Lang.ChangeLanguage("German")
-            Assert.Equal("Abbrechen", frm.Text)
-            Lang.ChangeLanguage("English")
-            Assert.Equal("Cancel", frm.Text)
-        End Using
+        ' Windows are used on the program's UI thread.
+        Dim texts As String() = UI.Run(Function()
+                                            Using frm As New LanguageForm
+                                                frm.Show()
+                                                Lang.ChangeLanguage("German")
+                                                Dim inGerman As String = frm.Text
+                                                Lang.ChangeLanguage("English")
+                                                Return {inGerman, frm.Text}
+                                            End Using
+                                        End Function)
+        Assert.Equal({"Abbrechen", "Cancel"}, texts)
     End Sub
 
     <Fact>
@@ -70,16 +74,11 @@ Public Class SupportTests
     <Fact>
     Public Sub MsgBox_RegisterButtonReturnsRetry()
         Dim shown As String = Nothing
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   Dim frm As Form = Application.OpenForms.OfType(Of frmMessage).FirstOrDefault
-                                   If frm Is Nothing Then Return
-                                   timer.Stop()
-                                   shown = frm.Controls("lblMessage").Text
-                                   Press(frm.Controls("btnRegister"))
-                               End Sub
-        timer.Start()
-        Assert.Equal(DialogResult.Retry, Tools.MsgBox.Show("Register first", MsgboxType.Critical, False, True))
+        UI.Answer(Of frmMessage)(Sub(f)
+                                     shown = f.lblMessage.Text
+                                     Press(f.btnRegister)
+                                 End Sub)
+        Assert.Equal(DialogResult.Retry, UI.Run(Function() Tools.MsgBox.Show("Register first", MsgboxType.Critical, False, True)))
         Assert.Equal("Register first", shown)
     End Sub
 

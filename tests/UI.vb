@@ -30,18 +30,24 @@ Public Module UI
         Config.dirLanguage = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Lang")
 
         Dim ready As New ManualResetEvent(False)
+        Dim failure As Exception = Nothing
         Dim t As New Thread(Sub()
-                                mainWindow = Global.YouTubeDownloaderSuite.My.MyProject.Forms.frmMain
-                                Dim timer As New System.Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
-                                AddHandler timer.Tick, AddressOf AnswerOpenWindows
-                                AddHandler mainWindow.Shown, Sub() ready.Set()
-                                Application.Run(mainWindow)
+                                Try
+                                    mainWindow = Global.YouTubeDownloaderSuite.My.MyProject.Forms.frmMain
+                                    Dim timer As New System.Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
+                                    AddHandler timer.Tick, AddressOf AnswerOpenWindows
+                                    AddHandler mainWindow.Shown, Sub() ready.Set()
+                                    Application.Run(mainWindow)
+                                Catch ex As Exception
+                                    failure = ex
+                                    ready.Set()
+                                End Try
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
         t.IsBackground = True
         Answer(Of frmTrialReminder)(Sub(f) f.DialogResult = DialogResult.OK)
         t.Start()
-        If Not ready.WaitOne(60000) Then Throw New TimeoutException("the main window did not start")
+        If Not ready.WaitOne(60000) OrElse failure IsNot Nothing Then Throw New Exception("the main window did not start", failure)
         WaitFor(Function() Not Application.OpenForms.OfType(Of frmTrialReminder).Any)
         Return mainWindow
     End Function
