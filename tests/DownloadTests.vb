@@ -13,16 +13,8 @@ Public Class DownloadTests
         End Get
     End Property
 
-    Private Shared Sub ClickOn(ByVal c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     Private Shared Sub Mouse(ByVal c As Control, ByVal method As String, ByVal button As MouseButtons, ByVal x As Integer, ByVal y As Integer)
         GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New MouseEventArgs(button, 1, x, y, 0)})
-    End Sub
-
-    Private Shared Sub ClickLink(ByVal l As LinkLabel)
-        GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(l, {New LinkLabelLinkClickedEventArgs(l.Links(0))})
     End Sub
 
     ''' <summary>

@@ -7,10 +7,6 @@ Imports System.Reflection
 <Collection("Program")>
 Public Class FormsTests
 
-    Private Shared Sub ClickOn(ByVal c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     ''' <summary>
     ''' Paints c and everything on it into a bitmap, so a drawing fault fails the test even where
     ''' the window lies beyond Xvfb's small screen and gets no paint message.

@@ -35,7 +35,7 @@ Public Class SearchTests
     ''' Clicks c as the mouse does; a ctl_button clicks only while enabled.
     ''' </summary>
     Private Shared Sub Click(ByVal c As Control)
-        UI.Run(Sub() GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty}))
+        UI.Run(Sub() ClickOn(c))
     End Sub
 
     ''' <summary>

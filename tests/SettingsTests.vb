@@ -16,17 +16,6 @@ Public Class SettingsTests
         UI.Run(Sub() UI.Main().ChangeTab(CurrentTab.Search))
     End Sub
 
-    ''' <summary>
-    ''' Raises a control's event through its protected On... method, as a click or key would.
-    ''' </summary>
-    Private Shared Sub Raise(ByVal c As Control, ByVal method As String, Optional ByVal e As EventArgs = Nothing)
-        c.GetType.GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {If(e, EventArgs.Empty)})
-    End Sub
-
-    Private Shared Sub ClickLink(ByVal l As LinkLabel)
-        Raise(l, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(l.Links(0)))
-    End Sub
-
     Private Shared Function Find(Of T As Control)(ByVal parent As Control, ByVal name As String) As T
         Return CType(parent.Controls.Find(name, True)(0), T)
     End Function

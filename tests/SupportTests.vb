@@ -76,17 +76,9 @@ Public Class SupportTests
         Dim shown As String = Nothing
         UI.Answer(Of frmMessage)(Sub(f)
                                      shown = f.lblMessage.Text
-                                     Press(f.btnRegister)
+                                     ClickOn(f.btnRegister)
                                  End Sub)
         Assert.Equal(DialogResult.Retry, UI.Run(Function() Tools.MsgBox.Show("Register first", MsgboxType.Critical, False, True)))
         Assert.Equal("Register first", shown)
-    End Sub
-
-    ''' <summary>
-    ''' Raises the button's MyClick, as a click on it does.
-    ''' </summary>
-    Private Shared Sub Press(ByVal button As Control)
-        Dim handlers As [Delegate] = GetType(ctl_button).GetField("MyClickEvent", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(button)
-        handlers.DynamicInvoke(button, EventArgs.Empty)
     End Sub
 End Class

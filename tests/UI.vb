@@ -103,6 +103,21 @@ Public Module UI
     Public Function OpenWindows(Of T As Form)() As List(Of T)
         Return Run(Function() Application.OpenForms.OfType(Of T).ToList)
     End Function
+    ''' <summary>
+    ''' Raises a control's event through its protected On... method, as the mouse or keyboard would;
+    ''' on the UI thread.
+    ''' </summary>
+    Public Sub Raise(ByVal c As Control, ByVal method As String, Optional ByVal e As EventArgs = Nothing)
+        c.GetType.GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {If(e, EventArgs.Empty)})
+    End Sub
+
+    Public Sub ClickOn(ByVal c As Control)
+        Raise(c, "OnClick")
+    End Sub
+
+    Public Sub ClickLink(ByVal l As LinkLabel)
+        Raise(l, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(l.Links(0)))
+    End Sub
 End Module
 
 ''' <summary>
