@@ -151,7 +151,7 @@ Public Class PanelDownload
 
     Private Sub Nav_MyClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles NavAll.MyClick, NavDownloading.MyClick, NavCompleted.MyClick
         Dim nav As ctl_download_nav = sender
-        currentFilter = If(nav Is NavAll, CurrentDownloadTab.All, nav.TabType)
+        currentFilter = nav.TabType
         For Each n As ctl_download_nav In New ctl_download_nav() {NavAll, NavDownloading, NavCompleted}
             If n IsNot nav Then n.Checked = False
         Next

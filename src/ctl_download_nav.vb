@@ -47,7 +47,7 @@ Public Class ctl_download_nav
         End Get
         Set(ByVal value As CurrentDownloadTab)
             _TabType = value
-            ' Values other than Downloading and Downloaded leave the current icon unchanged.
+            ' Values other than Downloading and Completed leave the current icon unchanged.
             Select Case _TabType
                 Case CurrentDownloadTab.Downloading
                     picIcon.Image = My.Resources.downloading
