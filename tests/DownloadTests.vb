@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The download list, the format choice, MP3, Live TV and found media, used through the panels of
 ''' the running main window. Each test uses links of its own and takes its items out again.
@@ -12,30 +10,6 @@ Public Class DownloadTests
             Return UI.Main().PanelDownload1
         End Get
     End Property
-
-    Private Shared Sub Mouse(ByVal c As Control, ByVal method As String, ByVal button As MouseButtons, ByVal x As Integer, ByVal y As Integer)
-        GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New MouseEventArgs(button, 1, x, y, 0)})
-    End Sub
-
-    ''' <summary>
-    ''' Runs action with the named Config properties set to the values given, then puts them back.
-    ''' The program is started first, so Config takes the test's folders.
-    ''' </summary>
-    Private Shared Sub WithConfig(ByVal action As Action, ByVal ParamArray settings As Object())
-        UI.Main()
-        Dim props As PropertyInfo() = Enumerable.Range(0, settings.Length \ 2).Select(Function(i) GetType(Config).GetProperty(settings(2 * i))).ToArray
-        Dim old As Object() = props.Select(Function(p) p.GetValue(Nothing)).ToArray
-        Try
-            For i As Integer = 0 To props.Length - 1
-                props(i).SetValue(Nothing, settings(2 * i + 1))
-            Next
-            action()
-        Finally
-            For i As Integer = 0 To props.Length - 1
-                props(i).SetValue(Nothing, old(i))
-            Next
-        End Try
-    End Sub
 
     Private Shared Function ItemOf(ByVal url As String) As ctl_download_item
         Dim p As PanelDownload = Panel
@@ -93,8 +67,8 @@ Public Class DownloadTests
                        UI.Answer(Of frmShowDownloadLog)(Sub(f)
                                                             log = f.rtbLogs.Text
                                                             Dim size As Size = f.Size
-                                                            Mouse(f.btnResize, "OnMouseDown", MouseButtons.Left, 2, 2)
-                                                            Mouse(f.btnResize, "OnMouseMove", MouseButtons.Left, 32, 22)
+                                                            Raise(f.btnResize, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0))
+                                                            Raise(f.btnResize, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 1, 32, 22, 0))
                                                             grown = f.Size - size
                                                             ClickOn(f.btnOk)
                                                         End Sub)

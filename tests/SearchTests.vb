@@ -222,15 +222,11 @@ Public Class SearchTests
     <Fact>
     Public Sub ASupportedLinkTypedInIsQueuedAndOtherTextIsSearched()
         Const link As String = "http://www.youtube.com/watch?v=SzFyCmmdKTx"
-        Dim confirm As Boolean = Config.VideoFormatConfirm
-        Try
-            Config.VideoFormatConfirm = False
-            TypeAndSearch(link)
-            Assert.False(UI.Run(Function() UI.Main().PanelDownload1.IsExistLink(link)))
-            Assert.True(UI.Run(Function() UI.Main().PanelDownload1.Visible))
-        Finally
-            Config.VideoFormatConfirm = confirm
-        End Try
+        UI.WithConfig(Sub()
+                          TypeAndSearch(link)
+                          Assert.False(UI.Run(Function() UI.Main().PanelDownload1.IsExistLink(link)))
+                          Assert.True(UI.Run(Function() UI.Main().PanelDownload1.Visible))
+                      End Sub, "VideoFormatConfirm", False)
         Assert.Equal(Lang.searchNoResult, SearchForMessage("http://www.example.com/paper-airplane"))
     End Sub
 
@@ -238,33 +234,27 @@ Public Class SearchTests
     Public Sub ResultsAreQueuedOnceByTheirButtonAndBySelection()
         Dim items As List(Of ctl_search_item) = Search("cat")
         Dim download As PanelDownload = UI.Main().PanelDownload1
-        Dim tips As Boolean = Config.DownloadShowTipsSearch, confirm As Boolean = Config.VideoFormatConfirm
-        Try
-            Config.VideoFormatConfirm = False
-            Config.DownloadShowTipsSearch = True
-            UI.Answer(Of frmAdd2DownloadSuccess)(Sub(f)
-                                                     f.cbDontShow.Checked = True
-                                                     Click(f.btnOK)
-                                                 End Sub)
-            Dim drawing As ctl_search_item = items.Single(Function(i) i.Title = "Learn to draw a cat")
-            Click(drawing.btnSearchDownload)
-            Assert.False(Config.DownloadShowTipsSearch)
-            Assert.Equal(SearchStatus.Download, drawing.Status)
-            Assert.False(UI.Run(Function() download.IsExistLink(drawing.URL)))
-            Dim message As Func(Of String) = AnswerMessage("btnOK")
-            Click(drawing.Pic)
-            Assert.Equal(Lang.commDuplicateDownload.Replace("[#Title#]", drawing.Title), message())
+        UI.WithConfig(Sub()
+                          UI.Answer(Of frmAdd2DownloadSuccess)(Sub(f)
+                                                                   f.cbDontShow.Checked = True
+                                                                   Click(f.btnOK)
+                                                               End Sub)
+                          Dim drawing As ctl_search_item = items.Single(Function(i) i.Title = "Learn to draw a cat")
+                          Click(drawing.btnSearchDownload)
+                          Assert.False(Config.DownloadShowTipsSearch)
+                          Assert.Equal(SearchStatus.Download, drawing.Status)
+                          Assert.False(UI.Run(Function() download.IsExistLink(drawing.URL)))
+                          Dim message As Func(Of String) = AnswerMessage("btnOK")
+                          Click(drawing.Pic)
+                          Assert.Equal(Lang.commDuplicateDownload.Replace("[#Title#]", drawing.Title), message())
 
-            Dim others As List(Of ctl_search_item) = items.Where(Function(i) i IsNot drawing).ToList
-            UI.Run(Sub()
-                       others.ForEach(Sub(i) i.Checked = True)
-                       Panel.menuDownload.PerformClick()
-                   End Sub)
-            Assert.True(UI.Run(Function() download.Visible AndAlso others.All(Function(i) Not download.IsExistLink(i.URL))))
-        Finally
-            Config.DownloadShowTipsSearch = tips
-            Config.VideoFormatConfirm = confirm
-        End Try
+                          Dim others As List(Of ctl_search_item) = items.Where(Function(i) i IsNot drawing).ToList
+                          UI.Run(Sub()
+                                     others.ForEach(Sub(i) i.Checked = True)
+                                     Panel.menuDownload.PerformClick()
+                                 End Sub)
+                          Assert.True(UI.Run(Function() download.Visible AndAlso others.All(Function(i) Not download.IsExistLink(i.URL))))
+                      End Sub, "VideoFormatConfirm", False, "DownloadShowTipsSearch", True)
     End Sub
 
     <Fact>

@@ -104,6 +104,26 @@ Public Module UI
         Return Run(Function() Application.OpenForms.OfType(Of T).ToList)
     End Function
     ''' <summary>
+    ''' Runs action with the named Config properties set to the values given, then puts them back.
+    ''' The program is started first, so Config takes the test's folders.
+    ''' </summary>
+    Public Sub WithConfig(ByVal action As Action, ByVal ParamArray settings As Object())
+        Main()
+        Dim props As Reflection.PropertyInfo() = Enumerable.Range(0, settings.Length \ 2).Select(Function(i) GetType(Config).GetProperty(settings(2 * i))).ToArray
+        Dim old As Object() = props.Select(Function(p) p.GetValue(Nothing)).ToArray
+        Try
+            For i As Integer = 0 To props.Length - 1
+                props(i).SetValue(Nothing, settings(2 * i + 1))
+            Next
+            action()
+        Finally
+            For i As Integer = 0 To props.Length - 1
+                props(i).SetValue(Nothing, old(i))
+            Next
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Raises a control's event through its protected On... method, as the mouse or keyboard would;
     ''' on the UI thread.
     ''' </summary>
