@@ -160,15 +160,16 @@ Public Class DownloadTests
         Dim channels As List(Of ctl_tv_item) = UI.Run(Function() main.PanelTV1.PanelChannels.Controls.OfType(Of ctl_tv_item).ToList)
         Assert.Equal({"Example News", "Example Music", "Example Sport"}, channels.Select(Function(c) c.lblTitle.Text))
         WithConfig(Sub() UI.Run(Sub() ClickOn(channels(1).btnDownload)), "DownloadShowTipsLiveTv", False)
-        Dim item As ctl_download_item = ItemOf("rtmp://live.tv.example/music")
+        Dim item As ctl_download_item = ItemOf("rtmp://localhost:19362/live/music")
         Assert.Equal(DownloadType.RTMP, item.Type)
-        WaitForStatus(item, DownloadStatus.Error)
-        Assert.Contains("RTMPDump", item.Logs)
-        Assert.Contains(UI.Run(Function() item.lblStatus.Text).Split({": "}, 2, StringSplitOptions.None)(1), item.Logs)
+        WaitForStatus(item, DownloadStatus.Complete)
+        Assert.EndsWith("\Example Music.flv", item.FileName)
+        Assert.True(New IO.FileInfo(item.FileName).Length > 0)
         Forget(item)
 
-        UI.Run(Sub() ClickOn(channels(1).btnPlay))
-        UI.WaitFor(Function() UI.OpenWindows(Of frmFullPlayer).Any(Function(p) p.txtOutput.Text.Contains("rtmpdump")))
+        ' Another channel: the one just downloaded is being started again by its stand-in.
+        UI.Run(Sub() ClickOn(channels(0).btnPlay))
+        UI.WaitFor(Function() UI.OpenWindows(Of frmFullPlayer).Any(Function(p) p.txtOutput.Text.Contains("download complete")))
         UI.Run(Sub() UI.OpenWindows(Of frmFullPlayer).ForEach(Sub(p) p.Close()))
     End Sub
 
@@ -324,8 +325,8 @@ Public Class DownloadTests
         Dim channels As ctl_tv_item() = UI.Run(Function() main.PanelTV1.PanelChannels.Controls.OfType(Of ctl_tv_item).Where(Function(c) c.TVInfo.title <> "Example Music").ToArray)
         WithConfig(Sub() UI.Run(Sub() Array.ForEach(channels, Sub(c) ClickOn(c.btnDownload))), "DownloadShowTipsLiveTv", False)
         Dim items As ctl_download_item() = channels.Select(Function(c) ItemOf(c.TVInfo.link)).ToArray
-        UI.WaitFor(Function() items.All(Function(i) i.Status = DownloadStatus.Error))
-        Assert.Contains("ApowersoftDump.dll -r ""rtmp://live.tv.example/news"" -W ""http://tv.example/player.swf"" -p ""http://tv.example/news"" -y ""news"" -o """ & Config.DownloadPath & "\Example News.flv""", items(0).Logs)
+        UI.WaitFor(Function() items.All(Function(i) i.Status = DownloadStatus.Complete))
+        Assert.Contains("ApowersoftDump.dll -r ""rtmp://localhost:19361/live/news"" -W ""http://tv.example/player.swf"" -p ""http://tv.example/news"" -y ""news"" -o """ & Config.DownloadPath & "\Example News.flv""", items(0).Logs)
         Assert.Contains("-p ""http://tv.example/sport"" -o """, items(1).Logs)
         Forget(items)
     End Sub

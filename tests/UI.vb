@@ -24,10 +24,15 @@ Public Module UI
         Environment.SetEnvironmentVariable("HOME", Home)
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Home & "/.config")
         Environment.SetEnvironmentVariable("CAPTURE_HOST_FILE", Home & "/capture.txt")
-        Server = WebServer.Start(0, IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data"))
+        Dim data As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data")
+        Server = WebServer.Start(0, data)
+        RtmpServer.Start(data)
         Net.WebRequest.DefaultWebProxy = New Net.WebProxy("127.0.0.1", Server.Port)
         Config.AppCloseConfirm = False
         Config.dirLanguage = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Lang")
+        ' The shipped TV list, not one that an earlier run left in the user data folder.
+        IO.Directory.CreateDirectory(Home)
+        Config.fileTVList = IO.Path.Combine(Home, "tv-list.xml")
 
         Dim ready As New ManualResetEvent(False)
         Dim failure As Exception = Nothing
