@@ -42,12 +42,18 @@ Public Module FoundMedia
         main.BeginInvoke(New MethodInvoker(Sub() Notice(url, size)))
     End Sub
 
+    ''' <summary>
+    ''' A stream is reported as the RTMP program's command, "rtmpdump -r &lt;rtmp address&gt;", and
+    ''' queued as an RTMP item of that address.
+    ''' </summary>
     Public Sub Notice(ByVal url As String, ByVal size As Long)
+        Dim type As DownloadType = If(url.StartsWith("rtmpdump -r"), DownloadType.RTMP, DownloadType.Record)
+        If type = DownloadType.RTMP Then url = url.Substring("rtmpdump -r".Length).Trim
         If Not IsWanted(url, size) Then Return
         If Config.RecordShowMediaFoundNotice Then
             Dim f As New frmFoundMediaNotice(url)
             f.Show()
         End If
-        If Config.RecordAutoStart Then frmMain.PanelDownload1.AddToDownload(DownloadType.Record, url, "")
+        If Config.RecordAutoStart Then frmMain.PanelDownload1.AddToDownload(type, url, "")
     End Sub
 End Module

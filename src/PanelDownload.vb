@@ -51,9 +51,9 @@ Public Class PanelDownload
     End Function
 
     ''' <summary>
-    ''' Queues a link; False when it is in the list already. A link of a site with format choices
-    ''' asks for the format first while Config.VideoFormatConfirm. An RTMP item takes the stream's
-    ''' swf, page and play path.
+    ''' Queues a link; False when it is in the list already, or when its format choice is cancelled.
+    ''' A link of a site with format choices asks for the format first while
+    ''' Config.VideoFormatConfirm. An RTMP item takes the stream's swf, page and play path.
     ''' </summary>
     Public Function AddToDownload(ByVal type As DownloadType, ByVal url As String, ByVal title As String, Optional ByVal image As Image = Nothing, Optional ByVal swfUrl As String = "", Optional ByVal pageUrl As String = "", Optional ByVal playPath As String = "", Optional ByVal imageUrl As String = "") As Boolean
         If Not IsExistLink(url) Then Return False
@@ -61,7 +61,10 @@ Public Class PanelDownload
         item.SwfUrl = swfUrl
         item.PageUrl = pageUrl
         item.PlayPath = playPath
-        If type = DownloadType.URL Then ChooseFormat(item)
+        If type = DownloadType.URL AndAlso Not ChooseFormat(item) Then
+            item.Dispose()
+            Return False
+        End If
         AddHandler item.StatusChanged, AddressOf Item_StatusChanged
         AddHandler item.RemoveClicked, AddressOf Item_RemoveClicked
         PanelItems.Controls.Add(item)
@@ -69,13 +72,16 @@ Public Class PanelDownload
         Return True
     End Function
 
-    Private Sub ChooseFormat(ByVal item As ctl_download_item)
+    ''' <summary>
+    ''' False when the format choice is cancelled.
+    ''' </summary>
+    Private Function ChooseFormat(ByVal item As ctl_download_item) As Boolean
         Dim site As String = Func.AV.AllSupportedWebsites(Func.AV.CheckVideoType(item.URL)).ToLower
         For Each web As VideoFormatWebsites In [Enum].GetValues(GetType(VideoFormatWebsites))
             If Not site.StartsWith(web.ToString.ToLower & ".") Then Continue For
             If Config.VideoFormatConfirm Then
                 Using f As New frmVideoQualitySelect(web)
-                    f.ShowDialog(frmMain)
+                    If f.ShowDialog(frmMain) <> DialogResult.OK Then Return False
                 End Using
             End If
             Select Case web
@@ -95,7 +101,8 @@ Public Class PanelDownload
                 Case VideoFormatWebsites.YouKu : item.Format = Config.YoukuVideoFormat
             End Select
         Next
-    End Sub
+        Return True
+    End Function
 
     ''' <summary>
     ''' Starts waiting items, in list order, while fewer than Config.DownloadMaxCount run.
@@ -167,10 +174,10 @@ Public Class PanelDownload
     Private Sub btnAdd_MyClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAdd.MyClick
         Dim url As String = txtLink.Text.Trim
         If MySource1.CheckVideoType(url) = 0 Then Return
-        If AddToDownload(DownloadType.URL, url, "") Then
-            txtLink.Text = ""
-        Else
+        If Not IsExistLink(url) Then
             Tools.MsgBox.Show(Lang.commDuplicateDownload.Replace("[#Title#]", url), MsgboxType.Critical)
+        ElseIf AddToDownload(DownloadType.URL, url, "") Then
+            txtLink.Text = ""
         End If
     End Sub
 End Class

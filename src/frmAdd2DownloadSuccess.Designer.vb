@@ -37,7 +37,7 @@ Partial Class frmAdd2DownloadSuccess
         Me.Ctl_message_window1.MycolorBorder = System.Drawing.Color.FromArgb(CType(CType(60, Byte), Integer), CType(CType(60, Byte), Integer), CType(CType(60, Byte), Integer))
         Me.Ctl_message_window1.Myorientation = Orientation.Bottom
         Me.Ctl_message_window1.Name = "Ctl_message_window1"
-        Me.Ctl_message_window1.Size = New System.Drawing.Size(240, 94)
+        Me.Ctl_message_window1.Size = New System.Drawing.Size(240, 108)
         Me.Ctl_message_window1.TabIndex = 1
         '
         'p
@@ -48,7 +48,7 @@ Partial Class frmAdd2DownloadSuccess
         Me.p.Controls.Add(Me.btnOK)
         Me.p.Location = New System.Drawing.Point(6, 6)
         Me.p.Name = "p"
-        Me.p.Size = New System.Drawing.Size(228, 54)
+        Me.p.Size = New System.Drawing.Size(228, 68)
         Me.p.TabIndex = 0
         '
         'lblMsg
@@ -57,7 +57,7 @@ Partial Class frmAdd2DownloadSuccess
         Me.lblMsg.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
         Me.lblMsg.Location = New System.Drawing.Point(6, 4)
         Me.lblMsg.Name = "lblMsg"
-        Me.lblMsg.Size = New System.Drawing.Size(216, 18)
+        Me.lblMsg.Size = New System.Drawing.Size(216, 32)
         Me.lblMsg.TabIndex = 0
         Me.lblMsg.Text = "Added to the download list."
         '
@@ -65,7 +65,7 @@ Partial Class frmAdd2DownloadSuccess
         '
         Me.cbDontShow.AutoSize = True
         Me.cbDontShow.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.cbDontShow.Location = New System.Drawing.Point(6, 30)
+        Me.cbDontShow.Location = New System.Drawing.Point(6, 44)
         Me.cbDontShow.Name = "cbDontShow"
         Me.cbDontShow.Size = New System.Drawing.Size(130, 17)
         Me.cbDontShow.TabIndex = 1
@@ -73,7 +73,7 @@ Partial Class frmAdd2DownloadSuccess
         '
         'btnOK
         '
-        Me.btnOK.Location = New System.Drawing.Point(147, 26)
+        Me.btnOK.Location = New System.Drawing.Point(147, 40)
         Me.btnOK.Name = "btnOK"
         Me.btnOK.Size = New System.Drawing.Size(75, 24)
         Me.btnOK.TabIndex = 2
@@ -84,7 +84,7 @@ Partial Class frmAdd2DownloadSuccess
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.Maroon
-        Me.ClientSize = New System.Drawing.Size(240, 94)
+        Me.ClientSize = New System.Drawing.Size(240, 108)
         Me.Controls.Add(Me.p)
         Me.Controls.Add(Me.Ctl_message_window1)
         Me.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

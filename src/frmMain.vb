@@ -29,6 +29,8 @@ Public Class frmMain
     End Sub
 
     Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Config.DownloadMaxCount decides how many downloads run, not the per-host connection limit.
+        Net.ServicePointManager.DefaultConnectionLimit = Integer.MaxValue
         For Each folder As String In New String() {Config.dirCache, Config.dirTemp, Config.dirCacheSearchVideoImage, Config.dirCacheDownloadImage, Config.dirWebResource, Config.DownloadPath, Config.ConvertPath}
             IO.Directory.CreateDirectory(folder)
         Next

@@ -3,6 +3,10 @@ Imports ApowersoftVideo
 Public Class frmVideoQualitySelect
     Private allTabs As LinkLabel() = Nothing, allPans As Panel() = Nothing
     Private Opacity_Action As OpacityAction = OpacityAction.Loading
+    ''' <summary>
+    ''' The result the cancelled close had; the fade-out ends with it.
+    ''' </summary>
+    Private closingResult As DialogResult = DialogResult.Cancel
 
     Private Sub ChangeLanguageText()
         Me.Text = App.Name
@@ -236,14 +240,15 @@ Public Class frmVideoQualitySelect
 
     ''' <summary>
     ''' Closing is cancelled while Opacity is above OpacityStep and the fade-out timer is started
-    ''' instead. The tick's own Close() call comes back here once Opacity has fallen to OpacityStep
-    ''' or below, and that call is let through.
+    ''' instead. The tick sets the cancelled close's result again once Opacity has fallen to
+    ''' OpacityStep or below, and that close is let through with it.
     ''' </summary>
     Private Sub Me_Closing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Opacity_Action = OpacityAction.Closing
         Me.TimerOpacity.Enabled = True
 
         If Me.Opacity > OpacityStep Then
+            closingResult = Me.DialogResult
             e.Cancel = True
         Else
             e.Cancel = False
@@ -259,11 +264,11 @@ Public Class frmVideoQualitySelect
                 If newOpacity >= OpacityMax Then TimerOpacity.Enabled = False Else Me.Opacity = newOpacity
             Case OpacityAction.Closing
                 Me.Opacity = Me.Opacity - OpacityStep
-                ' Close() is only called at or below OpacityStep, the same bound Me_Closing uses
+                ' The form closes only at or below OpacityStep, the same bound Me_Closing uses
                 ' to let the close through, so the fade-out cannot loop forever.
                 If Me.Opacity <= OpacityStep Then
                     TimerOpacity.Enabled = False
-                    Me.Close()
+                    Me.DialogResult = closingResult
                 End If
         End Select
     End Sub

@@ -27,7 +27,7 @@ Public Class mySource
 
     ''' <summary>
     ''' The result is used as an index into AllSupportedWebsites, and 0 counts as unsupported and
-    ''' turns the text red. An exception, or Func.AV being Nothing, returns 0 and leaves the text
+    ''' turns the text red, but for an empty link. An exception, or Func.AV being Nothing, returns 0 and leaves the text
     ''' and colour unchanged.
     ''' </summary>
     Public Function CheckVideoType(ByVal url As String) As Integer
@@ -35,8 +35,9 @@ Public Class mySource
             If Func.AV IsNot Nothing Then
                 With Me.customComboBox1
                     Dim result As Integer = Func.AV.CheckVideoType(url)
-                    .Text = Func.AV.AllSupportedWebsites(result)
-                    If result <> 0 Then
+                    ' An empty link shows the first site, as the box does before anything is typed.
+                    .Text = Func.AV.AllSupportedWebsites(If(url = "", 1, result))
+                    If result <> 0 OrElse url = "" Then
                         .ForeColor = okColor
                     Else
                         .ForeColor = errorColor

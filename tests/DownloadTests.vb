@@ -110,6 +110,8 @@ Public Class DownloadTests
                                   ClickOn(Panel.btnAdd)
                                   Assert.Equal(count, Panel.PanelItems.Controls.Count)
                                   Panel.txtLink.Text = ""
+                                  Assert.Equal("youtube.com", Panel.MySource1.Title)
+                                  Assert.Equal(Color.Green, combo().ForeColor)
                               End Sub)
                    End Sub, "DownloadDisableAdultWebsites", True)
         UI.Run(Sub() Panel.InitSupportedWebsite())
@@ -119,9 +121,15 @@ Public Class DownloadTests
     Public Sub FormatChoiceIsAskedForAndItsFormatDownloaded()
         Const url As String = "http://www.youtube.com/watch?v=zHYIa4UOrGN"
         WithConfig(Sub()
+                       UI.Answer(Of frmVideoQualitySelect)(Sub(f) ClickOn(f.btnCancel))
+                       Assert.False(UI.Run(Function() Panel.AddToDownload(DownloadType.URL, url, "")))
+                       Assert.Null(ItemOf(url))
+
                        Dim onYouTubeTab As Boolean = False
                        UI.Answer(Of frmVideoQualitySelect)(Sub(f)
                                                                onYouTubeTab = f.pYouTube.Visible
+                                                               ' Chosen once it has faded in, as a user would.
+                                                               f.Opacity = 1
                                                                ClickOn(f.pYouTube.Controls.OfType(Of ctl_video_quality_item_youtube).First(Function(i) i.VideoFormat = ApowersoftVideo.YouTubeVideoFormat.WebM))
                                                                ClickOn(f.btnOK)
                                                            End Sub)
@@ -206,6 +214,8 @@ Public Class DownloadTests
                                                                         End Function)
                        UI.WaitFor(Function() items.All(Function(i) i.Status = DownloadStatus.Complete))
                        Assert.Equal(1, mostRunning)
+                       ' Nor does the connection limit hold back any of the most the settings allow (100).
+                       Assert.True(Net.ServicePointManager.FindServicePoint(New Uri(urls(0)), Net.WebRequest.DefaultWebProxy).ConnectionLimit >= 100)
                        Forget(items.ToArray)
                    End Sub, "DownloadMaxCount", 1, "DownloadAutoStart", True, "VideoFormatConfirm", False)
     End Sub
@@ -292,7 +302,18 @@ Public Class DownloadTests
                        Dim item As ctl_download_item = ItemOf(url)
                        Assert.Equal(DownloadType.Record, item.Type)
                        WaitForStatus(item, DownloadStatus.Complete)
-                       Forget(item)
+
+                       ' A stream comes as the RTMP program's command; its address is noticed and
+                       ' queued as an RTMP item, whatever the file-type exclusion.
+                       Const stream As String = "rtmp://localhost:19364/live/nachrichten"
+                       Config.RecordExcludeEnable = True
+                       Config.RecordShowMediaFoundNotice = True
+                       UI.Run(Sub() FoundMedia.Notice("rtmpdump -r " & stream, 600000))
+                       Assert.Single(UI.OpenWindows(Of frmFoundMediaNotice), Function(f) f.rtbUrl.Text = stream)
+                       Dim rtmp As ctl_download_item = ItemOf(stream)
+                       Assert.Equal(DownloadType.RTMP, rtmp.Type)
+                       WaitForStatus(rtmp, DownloadStatus.Complete)
+                       Forget(item, rtmp)
                    End Sub, "RecordSizeKB", 500, "RecordExcludeEnable", True, "RecordExcludeFileType", "swf, .flv", "RecordAutoStart", False, "RecordShowMediaFoundNotice", True)
     End Sub
 

@@ -70,6 +70,11 @@ Public Class FormsTests
         Dim tip As New frmAdd2DownloadSuccess
         UI.Run(Function() Answer(tip, "cbDontShow", "btnOK"))
         Assert.True(tip.isChecked)
+        ' Its whole message shows, in each language that ships.
+        For Each file As String In IO.Directory.GetFiles(Config.dirLanguage, "*.xml")
+            Dim text As String = XElement.Load(file).Element("commAddedToDownloadTips").Value
+            Assert.True(TextRenderer.MeasureText(text, tip.lblMsg.Font, New Size(tip.lblMsg.Width, 0), TextFormatFlags.WordBreak).Height <= tip.lblMsg.Height, text)
+        Next
     End Sub
 
     <Fact>
