@@ -27,8 +27,8 @@ Public Class mySource
 
     ''' <summary>
     ''' The result is used as an index into AllSupportedWebsites, and 0 counts as unsupported and
-    ''' turns the text red, but for an empty link. An exception, or Func.AV being Nothing, returns 0 and leaves the text
-    ''' and colour unchanged.
+    ''' turns the text red, but for an empty link. An exception, or Func.AV being Nothing, returns 0
+    ''' and leaves the text and colour unchanged.
     ''' </summary>
     Public Function CheckVideoType(ByVal url As String) As Integer
         Try
