@@ -4,7 +4,7 @@ Public Class frmVideoQualitySelect
     Private allTabs As LinkLabel() = Nothing, allPans As Panel() = Nothing
     Private Opacity_Action As OpacityAction = OpacityAction.Loading
     ''' <summary>
-    ''' The result the cancelled close had; the fade-out ends with it.
+    ''' The result of the latest close; the fade-out ends with it.
     ''' </summary>
     Private closingResult As DialogResult = DialogResult.Cancel
 
@@ -240,15 +240,15 @@ Public Class frmVideoQualitySelect
 
     ''' <summary>
     ''' Closing is cancelled while Opacity is above OpacityStep and the fade-out timer is started
-    ''' instead. The tick sets the cancelled close's result again once Opacity has fallen to
+    ''' instead. The tick sets the close's result again once Opacity has fallen to
     ''' OpacityStep or below, and that close is let through with it.
     ''' </summary>
     Private Sub Me_Closing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Opacity_Action = OpacityAction.Closing
         Me.TimerOpacity.Enabled = True
+        closingResult = Me.DialogResult
 
         If Me.Opacity > OpacityStep Then
-            closingResult = Me.DialogResult
             e.Cancel = True
         Else
             e.Cancel = False
