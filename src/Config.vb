@@ -129,9 +129,10 @@ Public Class Config
     Public Shared Sub InitSearchLang()
         Try
             ' The resource name has to match the embedded file exactly.
-            Dim stream As IO.Stream = Tools.GetResource("search_lang.xml")
             Dim xmldoc As New Xml.XmlDocument
-            xmldoc.Load(stream)
+            Using stream As IO.Stream = Tools.GetResource("search_lang.xml")
+                xmldoc.Load(stream)
+            End Using
             Dim Nodes As Xml.XmlNodeList = xmldoc.SelectNodes("/Apowersoft/item")
             ' The list is assigned before it is filled, so a failure inside the loop leaves a
             ' partial list that is not Nothing and is never reloaded. A failure before this line
@@ -350,8 +351,8 @@ Public Class Config
     Public Shared SizeFrmFull As New Size
 
     ''' <summary>
-    ''' Writes each key separately to fileConfig. Any exception is swallowed, so a failure partway
-    ''' leaves the keys written before it and drops the rest without notice.
+    ''' Writes each key separately to fileConfig. Any exception is logged, and a failure partway
+    ''' leaves the keys written before it and not the rest.
     ''' </summary>
     Public Shared Sub Save()
         Try
@@ -487,7 +488,7 @@ Public Class Config
             Dim strlocationFrmFull As String = String.Format("{0},{1},{2},{3}", LocationFrmFull.X, LocationFrmFull.Y, SizeFrmFull.Width, SizeFrmFull.Height)
             ini.WriteINI("Location", "frmFull", strlocationFrmFull, fileConfig)
         Catch ex As System.Exception
-
+            Tools.log(ex.ToString, True)
         End Try
     End Sub
 End Class

@@ -42,9 +42,9 @@ Public Class EasyHttp
             ' applies to one request only.
             UserAgent = "Mozilla/5.0 (Windows NT 6.1; rv:32.0) Gecko/20100101 Firefox/32.0"
         End With
-        ' A POST with empty PostData writes no body.
-        If Method = HTTPMethod.HTTP_POST AndAlso PostData <> String.Empty AndAlso ContentType = String.Empty Then
-            ContentType = "application/x-www-form-urlencoded" 'changing the ContentType depends on the type of data we send to web sever
+        ' A POST with empty PostData writes no body. Without a ContentType the body goes as a form.
+        If Method = HTTPMethod.HTTP_POST AndAlso PostData <> String.Empty Then
+            If ContentType = String.Empty Then ContentType = "application/x-www-form-urlencoded" 'changing the ContentType depends on the type of data we send to web sever
             'code the poSt string to be sent in a bytearray  
             MypostBytes = Encoder.GetBytes(PostData)
             With MyRequest

@@ -191,12 +191,11 @@ Public Class PanelSearch
 
                             btnDownloadAllVideos.isEnabled = True
 
-                            ' Images from URLs are fetched on a separate thread after the panel is
-                            ' filled. Items built from an already-loaded Image skip nothing here;
-                            ' Load is called for every item.
+                            ' Images from URLs are fetched on threads of their own after the panel
+                            ' is filled. Items built from an already-loaded Image skip nothing here;
+                            ' Load is called for every item, here on the UI thread that owns them.
                             load_image_thread.results = Panel_SearchResult.Controls
-                            Dim t As New Thread(AddressOf load_image_thread.Load)
-                            t.Start()
+                            load_image_thread.Load()
                         End With
                     Catch ex As Exception
                         log(ex.ToString, True)
@@ -218,6 +217,7 @@ Public Class PanelSearch
                 ' The page number is changed before the thread starts, because _StartSearch reads
                 ' CurrentSearchPage. Going back needs no registration; going forward does.
                 CurrentSearchPage = CurrentSearchPage + 1
+                SearchStatus_Start()
                 Dim t As New Thread(AddressOf _StartSearch)
                 t.Start()
             End If
@@ -227,6 +227,7 @@ Public Class PanelSearch
     Private Sub btnPreviousPage_MyClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPreviousPage.MyClick
         If Not IsSearching Then
             CurrentSearchPage = CurrentSearchPage - 1
+            SearchStatus_Start()
             Dim t As New Thread(AddressOf _StartSearch)
             t.Start()
         End If
@@ -466,22 +467,23 @@ Public Class PanelSearch
                     CurrentSearchPage = 1
                     TotalResultCount = 0
                     SearchResult = Nothing
+                    SearchStatus_Start()
                     Dim t As New Thread(AddressOf _StartSearch)
                     t.Start()
                 End If
             End If
         Catch ex As Exception
             SearchStatus_Exit()
+            log(ex.ToString, True)
         End Try
     End Sub
 
     ''' <summary>
     ''' Runs on its own thread, started by StartSearch and the paging buttons. It uses the SearchKey
-    ''' and CurrentSearchPage set before it started.
+    ''' and CurrentSearchPage set before it started; its starters set the busy state on the UI thread.
     ''' </summary>
     Private Sub _StartSearch()
         Try
-            SearchStatus_Start()
             ShowLoadingWindow()
 
             Dim vs As VideoSearch = New VideoSearch
@@ -499,10 +501,10 @@ Public Class PanelSearch
                 Invoke(DoSomething, "show_error_message", Nothing)
             End If
             CloseLoadingWindow()
-            SearchStatus_Exit()
+            Invoke(New MethodInvoker(AddressOf SearchStatus_Exit))
         Catch ex As Exception
             CloseLoadingWindow()
-            SearchStatus_Exit()
+            Invoke(New MethodInvoker(AddressOf SearchStatus_Exit))
             Invoke(DoSomething, "show_error_message", Nothing)
             log(ex.ToString, True)
         End Try
@@ -654,6 +656,8 @@ Public Class PanelSearch
                     End If
                 End With
             End If
+            ' Busy until GetVideoFromRss ends, so no second fetch or search overlaps this one.
+            SearchStatus_Start()
             Dim t As New Thread(AddressOf GetVideoFromRss)
             t.Start()
 
@@ -665,7 +669,7 @@ Public Class PanelSearch
         Try
             ShowLoadingWindow()
 
-            Dim channel As ctl_video_channel = cmbRecommendVideoChannel.SelectedItem
+            Dim channel As ctl_video_channel = Invoke(New Func(Of Object)(Function() cmbRecommendVideoChannel.SelectedItem))
             Dim html As String = channel.Html
 
             Dim urlstr As String = channel.RssUrl
@@ -716,6 +720,8 @@ Public Class PanelSearch
         Catch ex As Exception
             CloseLoadingWindow()
             log(ex.ToString, True)
+        Finally
+            Invoke(New MethodInvoker(AddressOf SearchStatus_Exit))
         End Try
     End Sub
 

@@ -40,10 +40,10 @@ Public Class UC_PageNav
                         ' value keeps the cap, so the getter returns at most 1000.
                         If _resultcount > SearchCountPerPage * 10 Then _resultcount = SearchCountPerPage * 10 '最多顯示 1000 個結果
 
-                        ' Enables one label per page needed, by index: 250 results give
-                        ' Ceiling(2.5) = 3, so indices 0 to 2, pages 1 to 3.
-                        For i As Short = 0 To CShort(Math.Ceiling(_resultcount / SearchCountPerPage) - 1)
-                            CType(.Controls.Item(i), LinkLabel).Enabled = True
+                        ' Enables one label per page needed, by index, and disables the rest: 250
+                        ' results give Ceiling(2.5) = 3, so indices 0 to 2, pages 1 to 3.
+                        For i As Short = 0 To .Controls.Count - 1
+                            CType(.Controls.Item(i), LinkLabel).Enabled = (i < Math.Ceiling(_resultcount / SearchCountPerPage))
                         Next
 
                     End If

@@ -14,6 +14,8 @@ Public Class ctl_line
         g.DrawLine(p1, New Point(0, 0), New Point(Me.Width, 0))
         g.DrawLine(p2, New Point(0, 1), New Point(Me.Width, 1))
         g.DrawLine(p1, New Point(0, 2), New Point(Me.Width, 2))
+        p1.Dispose()
+        p2.Dispose()
     End Sub
 
     Public Sub New()

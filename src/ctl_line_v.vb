@@ -11,6 +11,8 @@ Public Class ctl_line_v
         g.DrawLine(p1, New Point(0, 0), New Point(0, Me.Height))
         g.DrawLine(p2, New Point(1, 0), New Point(1, Me.Height))
         g.DrawLine(p1, New Point(2, 0), New Point(2, Me.Height))
+        p1.Dispose()
+        p2.Dispose()
     End Sub
 
     Public Sub New()

@@ -60,9 +60,8 @@ Public Class ctl_search_item
     '***************************************************************************
     Private Sub _CheckedStatusChanged()
         ck.Visible = _Selected
-        ' Visible is set before Checked. Changing ck.Checked fires ck_CheckedChanged, which
-        ' re-enters this method once. The nested call finds the box already matching and stops
-        ' there.
+        ' Visible is set before Checked. Changing ck.Checked fires ck_CheckedChanged, which finds
+        ' the box already matching and returns.
         ck.Checked = _Selected
 
         If _Selected Then
@@ -102,8 +101,8 @@ Public Class ctl_search_item
         Set(ByVal value As Boolean)
             _Selected = value
             _CheckedStatusChanged()
-            ' Raise the changed event
-            RaiseEvent SelectedChanged(Me, _Selected)
+            ' Raise the changed event; _CheckedStatusChanged has raised a deselection.
+            If _Selected Then RaiseEvent SelectedChanged(Me, _Selected)
         End Set
     End Property
 
@@ -412,6 +411,7 @@ Public Class ctl_search_item
                                 ' Ticking the box in the tip stops it from showing on later
                                 ' downloads.
                                 Config.DownloadShowTipsSearch = Not .isChecked
+                                .Dispose()
                             End With
                         End If
                     End If
@@ -426,8 +426,9 @@ Public Class ctl_search_item
     End Sub
 
     Private Sub ck_CheckedChanged(ByVal send As System.Windows.Forms.CheckBox, ByVal e As System.EventArgs) Handles ck.CheckedChanged
-        ' The box and _Selected already agree when this runs from _CheckedStatusChanged, so no
-        ' further change fires.
+        ' The box and _Selected already agree when this runs from _CheckedStatusChanged, which then
+        ' needs no second pass.
+        If _Selected = ck.Checked Then Return
         _Selected = ck.Checked
         _CheckedStatusChanged()
     End Sub
@@ -452,6 +453,7 @@ Public Class ctl_search_item
                                 .Owner = frmMain
                                 .ShowDialog()
                                 Config.DownloadShowTipsSearch = Not .isChecked
+                                .Dispose()
                             End With
                         End If
                     End If

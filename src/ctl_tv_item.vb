@@ -91,6 +91,7 @@ Public Class ctl_tv_item
                 Else
                     ret = False
                 End If
+                .Dispose()
             End With
         Else
             ret = True
@@ -112,6 +113,7 @@ Public Class ctl_tv_item
                         .Owner = frmMain
                         .ShowDialog()
                         Config.DownloadShowTipsLiveTv = Not .isChecked
+                        .Dispose()
                     End With
                 End If
 
@@ -145,6 +147,7 @@ Public Class ctl_tv_item
             player = Nothing
         End If
 
+        If preview_rtmp_process IsNot Nothing Then preview_rtmp_process.Dispose()
         preview_rtmp_process = New Process
 
         With preview_rtmp_process.StartInfo
@@ -207,8 +210,10 @@ Public Class ctl_tv_item
         If Not String.IsNullOrEmpty(outLine.Data) Then
             Dim s As String = outLine.Data.ToString.Trim.ToLower
             If s <> "" Then
-                If player IsNot Nothing Then
-                    player.ReceiveRTMPOutput(s)
+                ' Read once: closing the player sets the field to Nothing on the UI thread.
+                Dim p As frmFullPlayer = player
+                If p IsNot Nothing Then
+                    p.ReceiveRTMPOutput(s)
                 End If
             End If
 

@@ -99,6 +99,7 @@ Public Class ctl_video_quality_item_youtube
         For Each ctl As Control In Me.Controls.Cast(Of Control)().ToList()
             If (ctl.Name.Contains("RadioButton")) Then
                 Me.Controls.Remove(ctl)
+                ctl.Dispose()
             End If
         Next
 
@@ -148,6 +149,7 @@ Public Class ctl_video_quality_item_youtube
                 For Each ctl1 As Control In Me.Controls
                     If (ctl1.Name.Contains("RadioButton")) Then
                         getCheckboxByID(0).Checked = True
+                        _VideoResolution = getCheckboxByID(0).Text
                         Exit For
                     End If
                 Next

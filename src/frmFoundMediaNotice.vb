@@ -7,7 +7,7 @@ Public Class frmFoundMediaNotice
         InitializeComponent()
         ' Strips the "rtmpdump -r" prefix so the address left can match "http" below.
         If url.StartsWith("rtmpdump") Then
-            url = url.ToLower.Trim
+            url = url.Trim
             url = url.Replace("rtmpdump -r", "").Trim
         End If
         If url.StartsWith("http") Then

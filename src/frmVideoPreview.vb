@@ -112,6 +112,10 @@ Partial Public Class frmVideoPreview
         Try
             Select Case ActionType
 
+                Case "show_title"
+                    Me.Text = Args.ToString
+                    Me.MyForm1.Title = Me.Text
+
                 Case "show_error_message"
                     Dim errmsg As String = Args.ToString
                     Tools.MsgBox.Show(errmsg, MsgboxType.Critical, False, False)
@@ -335,7 +339,7 @@ Partial Public Class frmVideoPreview
                     wb.Navigate(temp_file)
             End Select
         Catch ex As Exception
-            Exit Try
+            Tools.log(ex.ToString, True)
         End Try
     End Sub
     ''' <summary>
@@ -352,8 +356,7 @@ Partial Public Class frmVideoPreview
     Private Sub LoadHTML()
         Try
             If Not Me.CurrentVideoEntry Is Nothing Then
-                Me.Text = Me.CurrentVideoEntry.Title
-                Me.MyForm1.Title = Me.Text
+                Me.Invoke(Me.DoSomething, "show_title", Me.CurrentVideoEntry.Title)
                 Me.CurrentPlayVideoLink = Me.CurrentVideoEntry.Link
                 Me.CurrentPlayVideoTitle = Me.CurrentVideoEntry.Title
 
@@ -381,7 +384,8 @@ Partial Public Class frmVideoPreview
                 CloseLoadingWindow()
             End If
         Catch ex As Exception
-            Exit Try
+            Tools.log(ex.ToString, True)
+            CloseLoadingWindow()
         End Try
     End Sub
 #End Region
@@ -453,6 +457,7 @@ Partial Public Class frmVideoPreview
                         .ShowDialog()
                         ' Ticking the box in the tip turns off future tips.
                         Config.DownloadShowTipsSearch = Not .isChecked
+                        .Dispose()
                     End With
                 End If
             Else

@@ -241,7 +241,7 @@ Public Class frmVideoQualitySelect
     ''' <summary>
     ''' Closing is cancelled while Opacity is above OpacityStep and the fade-out timer is started
     ''' instead. The tick sets the close's result again once Opacity has fallen to
-    ''' OpacityStep or below, and that close is let through with it.
+    ''' OpacityStep or below, and that close is let through with it, the timer stopped.
     ''' </summary>
     Private Sub Me_Closing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Opacity_Action = OpacityAction.Closing
@@ -252,6 +252,7 @@ Public Class frmVideoQualitySelect
             e.Cancel = True
         Else
             e.Cancel = False
+            Me.TimerOpacity.Enabled = False
         End If
     End Sub
 

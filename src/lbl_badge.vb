@@ -57,5 +57,9 @@ Public Class lbl_badge
 
         ' Width follows the drawn badge, which is twice textWidth.
         Me.Width = badge_left.Width + badge_right.Width
+
+        textureLeft.Dispose() : textureRight.Dispose()
+        sourceLeft.Dispose() : sourceRight.Dispose()
+        badge.Dispose() : numFont.Dispose()
     End Sub
 End Class

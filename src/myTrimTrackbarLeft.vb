@@ -19,19 +19,19 @@ Public Class myTrimTrackbarLeft
         End Get
         Set(ByVal v As Integer)
             TrackBarValue = v
-            If v = 0 Then
+            If v = TrackBarMin Then
                 pFore.Left = PBG.Left
                 ' picRed overlaps the handle by 1 px.
                 picRed.Left = PBG.Left - picRed.Width + 1
             Else
                 Dim PivalueX = Me.Width - pFore.Width
                 Dim PivalueY As Double
-                ' Pixels per unit, e.g. (130 - 14) / 100 = 1.16, so v = 50 puts the handle 58 px
-                ' right of PBG.Left.
-                PivalueY = PivalueX / TrackBarMax
+                ' Pixels per unit of Max - Min, e.g. (130 - 14) / 100 = 1.16, so v = 50 puts the
+                ' handle 58 px right of PBG.Left.
+                PivalueY = PivalueX / (TrackBarMax - TrackBarMin)
                 Dim cvalue
-                cvalue = PivalueY * v
-                If cvalue >= TrackBarMax Then
+                cvalue = PivalueY * (v - TrackBarMin)
+                If v >= TrackBarMax Then
                     pFore.Left = PBG.Left + PBG.Width - pFore.Width
                     picRed.Left = pFore.Left - picRed.Width + 1
                 Else
@@ -99,11 +99,11 @@ Public Class myTrimTrackbarLeft
 
                 Dim PivalueX = Me.Width - .Width
                 Dim PivalueY As Double
-                PivalueY = PivalueX / TrackBarMax
+                PivalueY = PivalueX / (TrackBarMax - TrackBarMin)
                 Dim cvalue As Double
                 cvalue = Sleft - PBG.Left
                 ' Inverts the setter's scale: 58 px / 1.16 = 50.
-                TrackBarValue = Convert.ToInt64(cvalue / PivalueY)
+                TrackBarValue = Convert.ToInt64(cvalue / PivalueY) + TrackBarMin
                 ' Raised only for accepted left-button moves, with pFore as sender.
                 RaiseEvent Scroll(sender, e)
             End If

@@ -64,6 +64,24 @@ Public Class FormsTests
     End Sub
 
     <Fact>
+    Public Sub PageNavAndTrimTrackbarFollowTheirValues()
+        UI.Run(Sub()
+                   Using host As New Form
+                       Dim nav As New UC_PageNav, bar As New myTrimTrackbarLeft
+                       host.Controls.AddRange({nav, bar})
+                       host.Show()
+                       ' A smaller count leaves only its own pages on.
+                       nav.ResultCount = 1000
+                       nav.ResultCount = 250
+                       Assert.Equal(3, nav.FlowLayoutPanel1.Controls.Cast(Of Control).Count(Function(l) l.Enabled))
+                       ' At 95 of 100 the handle lies 95% along its travel, short of the end.
+                       bar.Value = 95
+                       Assert.Equal(CInt(95 * (bar.Width - bar.pFore.Width) / 100), bar.pFore.Left - bar.PBG.Left)
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub DialogsGiveTheirAnswers()
         Assert.Equal(DialogResult.OK, UI.Run(Function() Answer(New frmAdultSection, "btnOK")))
         Assert.Equal(DialogResult.Cancel, UI.Run(Function() Answer(New frmAdultSection, "btnCancel")))

@@ -10,14 +10,20 @@ Imports System.Text.RegularExpressions
 Public Class SearchTests
     Implements IDisposable
 
+    ''' <summary>
+    ''' Windows Forms checks every window's use as under a debugger, so a worker thread that
+    ''' touches a window fails the test.
+    ''' </summary>
     Public Sub New()
         UI.Main()
+        Control.CheckForIllegalCrossThreadCalls = True
     End Sub
 
     ''' <summary>
     ''' The main window goes back to the Search tab it starts with.
     ''' </summary>
     Public Sub Dispose() Implements IDisposable.Dispose
+        Control.CheckForIllegalCrossThreadCalls = False
         UI.Run(Sub() UI.Main().ChangeTab(CurrentTab.Search))
     End Sub
 
@@ -50,13 +56,17 @@ Public Class SearchTests
         Return Function() shown
     End Function
 
-    Private Shared Sub TypeAndSearch(ByVal text As String)
-        UI.Run(Sub()
-                   UI.Main().ChangeTab(CurrentTab.Search)
-                   Panel.txtKey.Text = text
-               End Sub)
-        Click(Panel.Controls.Find("btnSearch", True)(0))
-    End Sub
+    ''' <summary>
+    ''' Gives whether the panel is busy once the click is handled, as a second Enter would find it.
+    ''' </summary>
+    Private Shared Function TypeAndSearch(ByVal text As String) As Boolean
+        Return UI.Run(Function()
+                          UI.Main().ChangeTab(CurrentTab.Search)
+                          Panel.txtKey.Text = text
+                          ClickOn(Panel.Controls.Find("btnSearch", True)(0))
+                          Return Panel.IsSearching
+                      End Function)
+    End Function
 
     Private Shared Function WaitForNewResults(ByVal action As Action) As List(Of ctl_search_item)
         Dim before As List(Of ctl_search_item) = Results()
@@ -89,9 +99,15 @@ Public Class SearchTests
                End Sub)
     End Sub
 
-    Private Shared Sub SelectChannel(ByVal title As String)
-        UI.Run(Sub() Panel.cmbRecommendVideoChannel.SelectedItem = Panel.cmbRecommendVideoChannel.Items.Cast(Of ctl_video_channel).Single(Function(c) c.Tag = title))
-    End Sub
+    ''' <summary>
+    ''' Gives whether the panel is busy once the choice is handled.
+    ''' </summary>
+    Private Shared Function SelectChannel(ByVal title As String) As Boolean
+        Return UI.Run(Function()
+                          Panel.cmbRecommendVideoChannel.SelectedItem = Panel.cmbRecommendVideoChannel.Items.Cast(Of ctl_video_channel).Single(Function(c) c.Tag = title)
+                          Return Panel.IsSearching
+                      End Function)
+    End Function
 
     Private Shared Function Titles(ByVal items As List(Of ctl_search_item)) As String()
         Return items.Select(Function(i) i.Title).ToArray
@@ -99,7 +115,9 @@ Public Class SearchTests
 
     <Fact>
     Public Sub KeywordSearchShowsAPageWithTheCountAndNextNeedsRegistration()
-        Assert.Equal(20, Search("music").Count)
+        Dim busy As Boolean = False
+        Assert.Equal(20, WaitForNewResults(Sub() busy = TypeAndSearch("music")).Count)
+        Assert.True(busy)
         Assert.Equal(21, UI.Run(Function() UI.Main().NavSearch.Count))
         Assert.True(UI.Run(Function() Panel.btnNextPage.isEnabled AndAlso Not Panel.btnPreviousPage.isEnabled))
         Dim message As Func(Of String) = AnswerMessage("btnOK")
@@ -184,7 +202,9 @@ Public Class SearchTests
 
     <Fact>
     Public Sub ChannelFeedsAreListedAndAdultChannelsAskFirst()
-        Dim items As List(Of ctl_search_item) = WaitForNewResults(Sub() SelectChannel("Most Viewed"))
+        Dim busy As Boolean = False
+        Dim items As List(Of ctl_search_item) = WaitForNewResults(Sub() busy = SelectChannel("Most Viewed"))
+        Assert.True(busy)
         Assert.Equal({"Football highlights of the week", "Electronic dance music mix", "Classical music for babies", "Piano music for sleep"}, Titles(items))
 
         UI.Answer(Of frmAdultSection)(Sub(f) Click(f.btnCancel))
@@ -289,6 +309,7 @@ Public Class SearchTests
         Assert.DoesNotMatch("\{(video_items|init_video_title|video_object|video_width|video_height|showbox_width|init_video_object)\}", page)
 
         Dim preview As frmVideoPreview = UI.OpenWindows(Of frmVideoPreview).Single
+        Assert.Equal("Easy chess openings", UI.Run(Function() preview.Text))
         Dim tips As Boolean = Config.DownloadShowTipsSearch, confirm As Boolean = Config.VideoFormatConfirm
         Try
             Config.VideoFormatConfirm = False

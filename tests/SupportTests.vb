@@ -22,6 +22,29 @@ Public Class SupportTests
     End Sub
 
     <Fact>
+    Public Sub EasyHttp_PostSendsItsBodyAsTheTypeGivenOrAsAForm()
+        Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        free.Start()
+        Dim url As String = String.Format("http://127.0.0.1:{0}/", CType(free.LocalEndpoint, Net.IPEndPoint).Port)
+        free.Stop()
+        Using listener As New Net.HttpListener
+            listener.Prefixes.Add(url)
+            listener.Start()
+            ' Answers each request with the type and body it came with.
+            Threading.Tasks.Task.Run(Sub()
+                                         For i As Integer = 1 To 2
+                                             Dim context As Net.HttpListenerContext = listener.GetContext()
+                                             Dim reply As Byte() = Text.Encoding.UTF8.GetBytes(context.Request.ContentType & " " & New StreamReader(context.Request.InputStream).ReadToEnd)
+                                             context.Response.OutputStream.Write(reply, 0, reply.Length)
+                                             context.Response.Close()
+                                         Next
+                                     End Sub)
+            Assert.Equal("text/plain a=1", EasyHttp.Send(url, "a=1", EasyHttp.HTTPMethod.HTTP_POST, "text/plain"))
+            Assert.Equal("application/x-www-form-urlencoded b=2", EasyHttp.Send(url, "b=2", EasyHttp.HTTPMethod.HTTP_POST))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Layout_PlacesControlsAndSkipsNothing()
         Dim a As New Panel With {.Left = 10, .Width = 50}
         Dim b As New Panel With {.Width = 30}
