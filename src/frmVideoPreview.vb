@@ -356,7 +356,8 @@ Partial Public Class frmVideoPreview
     Private Sub LoadHTML()
         Try
             If Not Me.CurrentVideoEntry Is Nothing Then
-                Me.Invoke(Me.DoSomething, "show_title", Me.CurrentVideoEntry.Title)
+                ' Posted, not Invoked: Mono runs an Invoke made during Load on this thread.
+                Me.BeginInvoke(Me.DoSomething, "show_title", Me.CurrentVideoEntry.Title)
                 Me.CurrentPlayVideoLink = Me.CurrentVideoEntry.Link
                 Me.CurrentPlayVideoTitle = Me.CurrentVideoEntry.Title
 

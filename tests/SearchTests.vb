@@ -109,6 +109,13 @@ Public Class SearchTests
                       End Function)
     End Function
 
+    ''' <summary>
+    ''' What the program has logged so far.
+    ''' </summary>
+    Private Shared Function Logged() As String
+        Return If(IO.File.Exists(Config.filelog), IO.File.ReadAllText(Config.filelog), "")
+    End Function
+
     Private Shared Function Titles(ByVal items As List(Of ctl_search_item)) As String()
         Return items.Select(Function(i) i.Title).ToArray
     End Function
@@ -299,7 +306,7 @@ Public Class SearchTests
     Public Sub PreviewPageListsRelatedVideosAndAddQueuesTheVideoShown()
         Const link As String = "http://www.youtube.com/watch?v=jHX2JiCLhKc"
         Dim item As ctl_search_item = Search("chess").Single
-        Dim before As String() = IO.Directory.GetFiles(Config.dirTemp)
+        Dim before As String() = IO.Directory.GetFiles(Config.dirTemp), logBefore As String = Logged()
         Click(item.btnSearchPlay)
         UI.WaitFor(Function() IO.Directory.GetFiles(Config.dirTemp).Except(before).Any)
         Dim page As String = IO.File.ReadAllText(IO.Directory.GetFiles(Config.dirTemp).Except(before).Single)
@@ -310,6 +317,8 @@ Public Class SearchTests
 
         Dim preview As frmVideoPreview = UI.OpenWindows(Of frmVideoPreview).Single
         Assert.Equal("Easy chess openings", UI.Run(Function() preview.Text))
+        ' Its loader left the window to the UI thread, failing nowhere.
+        Assert.DoesNotContain("Cross-thread", Logged().Substring(logBefore.Length))
         Dim tips As Boolean = Config.DownloadShowTipsSearch, confirm As Boolean = Config.VideoFormatConfirm
         Try
             Config.VideoFormatConfirm = False
