@@ -212,7 +212,7 @@ Public Class Lang
         ''' <summary>
         ''' Places each control right after the one before it, on the same line.
         ''' </summary>
-        Public Shared Sub d(ByVal ParamArray controls As Control())
+        Public Shared Sub LineUp(ByVal ParamArray controls As Control())
             Dim previous As Control = Nothing
             For Each c As Control In controls
                 If c Is Nothing Then Continue For

@@ -46,7 +46,7 @@ Public Class PanelDownload
     ''' <summary>
     ''' True while the link is not yet in the list, so it may be queued.
     ''' </summary>
-    Public Function IsExistLink(ByVal url As String) As Boolean
+    Public Function IsNewLink(ByVal url As String) As Boolean
         Return Not Items.Any(Function(i) i.URL = url)
     End Function
 
@@ -56,7 +56,7 @@ Public Class PanelDownload
     ''' Config.VideoFormatConfirm. An RTMP item takes the stream's swf, page and play path.
     ''' </summary>
     Public Function AddToDownload(ByVal type As DownloadType, ByVal url As String, ByVal title As String, Optional ByVal image As Image = Nothing, Optional ByVal swfUrl As String = "", Optional ByVal pageUrl As String = "", Optional ByVal playPath As String = "", Optional ByVal imageUrl As String = "") As Boolean
-        If Not IsExistLink(url) Then Return False
+        If Not IsNewLink(url) Then Return False
         Dim item As New ctl_download_item(type, url, title, image)
         item.SwfUrl = swfUrl
         item.PageUrl = pageUrl
@@ -174,7 +174,7 @@ Public Class PanelDownload
     Private Sub btnAdd_MyClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAdd.MyClick
         Dim url As String = txtLink.Text.Trim
         If MySource1.CheckVideoType(url) = 0 Then Return
-        If Not IsExistLink(url) Then
+        If Not IsNewLink(url) Then
             Tools.MsgBox.Show(Lang.commDuplicateDownload.Replace("[#Title#]", url), MsgboxType.Critical)
         ElseIf AddToDownload(DownloadType.URL, url, "") Then
             txtLink.Text = ""

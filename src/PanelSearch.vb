@@ -41,7 +41,7 @@ Public Class PanelSearch
 
         ToolTip1.SetToolTip(btnOptions, Lang.searchAdvanced)
 
-        Lang.Layout.d(lblRecommendVideoForMe, cmbRecommendVideoChannel, Nothing, Nothing, Nothing, Nothing, Nothing)
+        Lang.Layout.LineUp(lblRecommendVideoForMe, cmbRecommendVideoChannel, Nothing, Nothing, Nothing, Nothing, Nothing)
 
         Lang.Layout.Align2Right(ctl_line_bottom, btnDownloadAllVideos, btnNextPage, lblCurrentPage, btnPreviousPage, Nothing)
 
@@ -452,7 +452,7 @@ Public Class PanelSearch
                             With frmMain
                                 .ChangeTab(CurrentTab.Download)
                                 With .PanelDownload1
-                                    If .IsExistLink(SearchKey) Then
+                                    If .IsNewLink(SearchKey) Then
                                         .AddToDownload(DownloadType.URL, SearchKey, "", Nothing, "", "", "", "")
                                     End If
                                 End With
@@ -528,7 +528,7 @@ Public Class PanelSearch
                     If Not (t.Name = "ctl_get_more") Then
                         Dim item As ctl_search_item = con
                         With frmMain.PanelDownload1
-                            If .IsExistLink(item.URL) Then
+                            If .IsNewLink(item.URL) Then
                                 If .AddToDownload(DownloadType.URL, item.URL, item.Title, item.Image, "", "", "", item.ImageUrl) Then
                                     ' An item is marked as downloading only when AddToDownload
                                     ' reports success.
@@ -760,7 +760,7 @@ Public Class PanelSearch
                 Dim item As ctl_search_item = con
                 If item.Selected Then
                     With frmMain.PanelDownload1
-                        If .IsExistLink(item.URL) Then
+                        If .IsNewLink(item.URL) Then
                             If .AddToDownload(DownloadType.URL, item.URL, item.Title, item.Image, "", "", "", item.ImageUrl) Then
                                 item.Status = SearchStatus.Download
                             End If

@@ -44,10 +44,10 @@ Public Class PanelSettings
         lblCommaSeparated.Text = String.Format("( {0} )", Lang.optVideoRecordCommaSeparated)
         lblRecordSizeKB.Text = Lang.optVideoRecordAboveSize & Func.MaoHao
 
-        Lang.Layout.d(lblLanguage, Me.picFlag, Me.cbbLanguage)
-        Lang.Layout.d(lblOutputDownload, txtDownloadOutput)
-        Lang.Layout.d(lblOutputConvert, txtConvertOutput)
-        Lang.Layout.d(cbRecordExcludeFileType, txtExcludeFileType, lblCommaSeparated)
+        Lang.Layout.LineUp(lblLanguage, Me.picFlag, Me.cbbLanguage)
+        Lang.Layout.LineUp(lblOutputDownload, txtDownloadOutput)
+        Lang.Layout.LineUp(lblOutputConvert, txtConvertOutput)
+        Lang.Layout.LineUp(cbRecordExcludeFileType, txtExcludeFileType, lblCommaSeparated)
 
         ' The text box fills the gap between the label's right edge and the browse button, less 6
         ' px. With the label at 32 and 45 wide and the button at 513: 513 - 77 - 6 = 430. This
@@ -55,8 +55,8 @@ Public Class PanelSettings
         txtDownloadOutput.Width = btnBrowserDownloadOutput.Left - (lblOutputDownload.Left + lblOutputDownload.Width) - 6
         txtConvertOutput.Width = btnBrowserConvertOutput.Left - (lblOutputConvert.Left + lblOutputConvert.Width) - 6
 
-        Lang.Layout.d(lblRecordSizeKB, nudRecordAboveSize)
-        Lang.Layout.d(lblMaximumDownloads, nudDownloadMaximumSimultaneous, lblRecommendCounts)
+        Lang.Layout.LineUp(lblRecordSizeKB, nudRecordAboveSize)
+        Lang.Layout.LineUp(lblMaximumDownloads, nudDownloadMaximumSimultaneous, lblRecommendCounts)
 
     End Sub
 #End Region

@@ -32,7 +32,7 @@ Public Class PanelTV
 
     Public Sub ChangeLanguageText()
         lblLanguage.Text = Lang.menuLanguage & Func.MaoHao
-        Lang.Layout.d(lblLanguage, cmbLanguage)
+        Lang.Layout.LineUp(lblLanguage, cmbLanguage)
     End Sub
 
     Private Sub cmbLanguage_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbLanguage.SelectedIndexChanged

@@ -6,9 +6,9 @@ Public Class UC_PageNav
 
 
     ''' <summary>
-    ''' Despite its name, PageCount carries the clicked page number, 1 to 10.
+    ''' Carries the clicked page number, 1 to 10.
     ''' </summary>
-    Public Event PageClick(ByVal PageCount As Integer)
+    Public Event PageClick(ByVal PageNumber As Integer)
     Public Event PagePrev()
     Public Event PageNext()
 

@@ -394,7 +394,7 @@ Public Class ctl_search_item
 
                 ' A True result is taken to mean the URL may be queued. Otherwise the duplicate
                 ' message is shown.
-                If .IsExistLink(Me.URL) = True Then
+                If .IsNewLink(Me.URL) = True Then
                     If .AddToDownload(DownloadType.URL, Me.URL, Me.Title, Me.Image, "", "", "", Me.ImageUrl) Then
                         Me.Status = SearchStatus.Download
 
@@ -440,7 +440,7 @@ Public Class ctl_search_item
 
 
                 ' Same steps as Pic_Click.
-                If .IsExistLink(Me.URL) = True Then
+                If .IsNewLink(Me.URL) = True Then
                     If .AddToDownload(DownloadType.URL, Me.URL, Me.Title, Me.Image, "", "", "", Me.ImageUrl) Then
                         Me.Status = SearchStatus.Download
 

@@ -40,7 +40,7 @@ Public Class ctl_video_quality_item_dailymotion
                     picFormat.Image = My.Resources.video_quality_ld
             End Select
 
-            Lang.Layout.d(lblDesc, lblResolution, Nothing, Nothing, Nothing, Nothing, Nothing)
+            Lang.Layout.LineUp(lblDesc, lblResolution, Nothing, Nothing, Nothing, Nothing, Nothing)
         End Set
         Get
             Return _VideoFormat

@@ -88,7 +88,7 @@ Public Class DownloadTests
                        UI.Run(Sub() ClickOn(item.btnRemove))
                        UI.WaitFor(Function() item.IsDisposed)
                        Assert.False(IO.File.Exists(item.FileName))
-                       Assert.True(UI.Run(Function() Panel.IsExistLink(url)))
+                       Assert.True(UI.Run(Function() Panel.IsNewLink(url)))
                    End Sub, "VideoFormatConfirm", False, "YouTubeVideoFormat", ApowersoftVideo.YouTubeVideoFormat.HD, "DownloadDeleteConfirm", True, "DownloadDeleteFromDisk", True)
     End Sub
 
@@ -202,9 +202,9 @@ Public Class DownloadTests
         WithConfig(Sub()
                        Dim mostRunning As Integer = 0
                        Dim items As List(Of ctl_download_item) = UI.Run(Function()
-                                                                            Assert.True(Panel.IsExistLink(urls(0)))
+                                                                            Assert.True(Panel.IsNewLink(urls(0)))
                                                                             Dim added As List(Of ctl_download_item) = urls.Select(Function(u) Queue(u)).ToList
-                                                                            Assert.False(Panel.IsExistLink(urls(0)))
+                                                                            Assert.False(Panel.IsNewLink(urls(0)))
                                                                             Assert.False(Panel.AddToDownload(DownloadType.URL, urls(0), ""))
                                                                             Assert.Equal("Requesting Waitting Waitting", String.Join(" ", added.Select(Function(i) i.Status)))
                                                                             For Each item As ctl_download_item In added

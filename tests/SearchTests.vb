@@ -251,7 +251,7 @@ Public Class SearchTests
         Const link As String = "http://www.youtube.com/watch?v=SzFyCmmdKTx"
         UI.WithConfig(Sub()
                           TypeAndSearch(link)
-                          Assert.False(UI.Run(Function() UI.Main().PanelDownload1.IsExistLink(link)))
+                          Assert.False(UI.Run(Function() UI.Main().PanelDownload1.IsNewLink(link)))
                           Assert.True(UI.Run(Function() UI.Main().PanelDownload1.Visible))
                       End Sub, "VideoFormatConfirm", False)
         Assert.Equal(Lang.searchNoResult, SearchForMessage("http://www.example.com/paper-airplane"))
@@ -270,7 +270,7 @@ Public Class SearchTests
                           Click(drawing.btnSearchDownload)
                           Assert.False(Config.DownloadShowTipsSearch)
                           Assert.Equal(SearchStatus.Download, drawing.Status)
-                          Assert.False(UI.Run(Function() download.IsExistLink(drawing.URL)))
+                          Assert.False(UI.Run(Function() download.IsNewLink(drawing.URL)))
                           Dim message As Func(Of String) = AnswerMessage("btnOK")
                           Click(drawing.Pic)
                           Assert.Equal(Lang.commDuplicateDownload.Replace("[#Title#]", drawing.Title), message())
@@ -280,7 +280,7 @@ Public Class SearchTests
                                      others.ForEach(Sub(i) i.Checked = True)
                                      Panel.menuDownload.PerformClick()
                                  End Sub)
-                          Assert.True(UI.Run(Function() download.Visible AndAlso others.All(Function(i) Not download.IsExistLink(i.URL))))
+                          Assert.True(UI.Run(Function() download.Visible AndAlso others.All(Function(i) Not download.IsNewLink(i.URL))))
                       End Sub, "VideoFormatConfirm", False, "DownloadShowTipsSearch", True)
     End Sub
 
@@ -326,7 +326,7 @@ Public Class SearchTests
             ' As the page's script does when a related video is clicked.
             UI.Run(Sub() preview.ShowCurrentVideo("jHX2JiCLhKc", link, "Guitar music: blues improvisation"))
             Click(preview.btnDownloadThisVideo)
-            Assert.False(UI.Run(Function() UI.Main().PanelDownload1.IsExistLink(link)))
+            Assert.False(UI.Run(Function() UI.Main().PanelDownload1.IsNewLink(link)))
         Finally
             Config.DownloadShowTipsSearch = tips
             Config.VideoFormatConfirm = confirm

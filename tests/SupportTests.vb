@@ -49,7 +49,7 @@ Public Class SupportTests
         Dim a As New Panel With {.Left = 10, .Width = 50}
         Dim b As New Panel With {.Width = 30}
         Dim c As New Panel With {.Width = 20}
-        Lang.Layout.d(a, Nothing, b, c)
+        Lang.Layout.LineUp(a, Nothing, b, c)
         Assert.Equal({66, 102}, {b.Left, c.Left})
 
         Lang.Layout.Align2Right(New Panel With {.Left = 100, .Width = 200}, b, Nothing, c)
